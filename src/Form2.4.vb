@@ -1,0 +1,507 @@
+Imports System.IO
+Imports System.Collections.Specialized
+Imports System.Speech.Synthesis
+Imports SKYPE4COMLib
+Partial Public Class Form2
+    Inherits System.Windows.Forms.Form
+
+    Private Sub NdCallMowseMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NdCallMowseMenu.Click
+        On Error GoTo Err2
+        ' Item(1) is the first active call; with none, the error is cleared and nothing happens.
+        AxSkype1.ActiveCalls.Item(1).Finish()
+        Exit Sub
+Err2:
+        Err.Clear()   'Remove outstanding error
+    End Sub
+
+    Private Sub DaleteMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DaleteMenu.Click
+        ' Only the second list is checked because both lists hold the same contact at the same
+        ' index.
+        If cntctnmbrListBox.SelectedIndex = -1 Then
+            MsgBox("You must select a contact first.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Nothing)
+            Exit Sub
+        Else
+
+            Dim Slctindx As Integer = cntctnmbrListBox.SelectedIndex
+            Dim cntctName As Object = cntcListBox.Items(Slctindx)
+            ' Both rows leave the lists before the prompt, so answering No keeps them out of the
+            ' lists but leaves the files unchanged.
+            cntctnmbrListBox.Items.RemoveAt(Slctindx)
+            cntcListBox.Items.RemoveAt(Slctindx)
+
+            Dim msgbxmsg As String = "Delete this contact from file?" & vbCr & "This won't affect your online Skype list" & vbCr & "and will only change the contact lists" & vbCr & "shown when the program first starts."
+            Dim button As MsgBoxStyle
+            button = MsgBoxStyle.YesNo
+            Dim response As MsgBoxResult
+            response = MsgBox(msgbxmsg, button, "Delete contact? " & cntctName)
+
+            If response = MsgBoxResult.No Then Exit Sub
+            If response = MsgBoxResult.Yes Then
+                'save new list to file
+                Dim FileCount As Integer
+                ' FreeFile returns a file number not already in use.
+                FileCount = FreeFile()
+                ' OpenMode.Output overwrites the file. List2 gets cntcListBox and List1 gets
+                ' cntctnmbrListBox, one item per line in list order.
+                FileOpen(FileCount, "C:\Program Files\Skype Call Reminder\List2.txt", OpenMode.Output)
+                For Each listitem As Object In cntcListBox.Items
+                    PrintLine(FileCount, listitem.ToString())
+                Next
+                FileClose(FileCount)
+
+                Dim FileCntNo As Integer
+                FileCntNo = FreeFile()
+                FileOpen(FileCntNo, "C:\Program Files\Skype Call Reminder\List1.txt", OpenMode.Output)
+                For Each listitem As Object In cntctnmbrListBox.Items
+                    PrintLine(FileCntNo, listitem.ToString())
+                Next
+                FileClose(FileCntNo)
+                MsgBox("Change saved!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Nothing)
+            End If
+        End If
+    End Sub
+
+    Private Sub AdContctMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AdContctMenuItem.Click
+        Dim newddcontct As New aliasInfo
+        newddcontct.Show()
+    End Sub
+
+    Private Sub EdtLstMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EdtLstMenu.Click
+        ' "0" in abBox means no entry is chosen; lowercase "a" and "b" name the list being edited.
+        If abBox.Text = "0".ToString() Then
+            MsgBox("You must select a entry to edit first!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Nothing)
+            Exit Sub
+        End If
+        ' The form is shown before its fields are filled; ndxBox carries the selected index.
+        Dim editntry As New EdtNtry
+        editntry.Show()
+        If abBox.Text = "a".ToString() Then
+            editntry.theoldntryTextBox.Text = CStr(cntcListBox.Items.Item(cntcListBox.SelectedIndex))
+            editntry.ndxBox.Text = cntcListBox.SelectedIndex.ToString()
+        End If
+        If abBox.Text = "b".ToString() Then
+            editntry.theoldntryTextBox.Text = CStr(cntctnmbrListBox.Items.Item(cntctnmbrListBox.SelectedIndex))
+            editntry.ndxBox.Text = cntctnmbrListBox.SelectedIndex.ToString()
+        End If
+    End Sub
+
+    Private Sub SetButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetButton.Click
+        If Me.paidBox.CheckState = CheckState.Unchecked Then
+            MsgBox("You must register to access this feature.")
+            Exit Sub
+        End If
+        ' Any active call is handed to CanButton before a new reminder is queued.
+        If Me.Skype.ActiveCalls.Count > 0 Then
+            Me.CanButton.PerformClick()
+        End If
+        Dim cntcindx As String
+        If Me.cntcListBox.SelectedIndex = -1 And Me.cntctnmbrListBox.SelectedIndex = -1 Then
+            MsgBox("No contact selected to call")
+            Exit Sub
+        End If
+        If Me.RmdrTypComboBox.SelectedIndex = -1 Then
+            MsgBox("Please select reminder mode first under Remind Me.")
+            Exit Sub
+        End If
+        If Me.recrdedCheckBox.CheckState = CheckState.Unchecked And voicebox.Text = "" Then
+            MsgBox("Enter text message to read first!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Nothing)
+            Exit Sub
+        End If
+        If Me.recrdedCheckBox.CheckState = CheckState.Checked And fleTextBox.Text = "" Then
+            MsgBox("Select media to playback first!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Nothing)
+            Exit Sub
+        End If
+
+        ' cntcindx is set only when abBox holds "A" or "B". The letter and index end every entry
+        ' and are read back from the last two characters in sndTimer_Tick.
+        If Me.abBox.Text = "A".ToString() Then
+            cntcindx = "A".ToString() & Me.cntcListBox.SelectedIndex
+        End If
+        If Me.abBox.Text = "B".ToString() Then
+            cntcindx = "B".ToString() & Me.cntctnmbrListBox.SelectedIndex
+        End If
+        ' Weekly entries take an extra day-of-week field, so they are built at lbl.
+        If Me.RmdrTypComboBox.Text = "Call Phone Weekly".ToString() Then GoTo lbl
+        If Me.recrdedCheckBox.CheckState = CheckState.Unchecked Then
+            ' Entry layout is timestamp, mode, message or file path, then " Voice " or " Media "
+            ' and the list letter with index. sndTimer_Tick cuts fields by these positions, so any
+            ' change here must match the parsing there.
+            Me.msgsListBox.Items.Add(Me.DateTimePicker1.Value.ToString() & " " & Me.RmdrTypComboBox.Text.ToString() & " " & voicebox.Text.ToString() & " Voice " & cntcindx.ToString)
+        End If
+        If Me.recrdedCheckBox.CheckState = CheckState.Checked Then
+            Me.msgsListBox.Items.Add(Me.DateTimePicker1.Value.ToString() & " " & Me.RmdrTypComboBox.Text.ToString() & " " & fleTextBox.Text.ToString() & " Media " & cntcindx.ToString)
+        End If
+        Exit Sub
+' DyOfweekTextBox holds the weekday of the picked date, set in DateTimePicker1_ValueChanged.
+lbl:    Dim dyOfwk As String = DyOfweekTextBox.Text.ToString()
+        If Me.recrdedCheckBox.CheckState = CheckState.Unchecked Then
+            Me.msgsListBox.Items.Add(Me.DateTimePicker1.Value.ToString() & " " & Me.RmdrTypComboBox.Text.ToString() & " " & dyOfwk.ToString() & " " & voicebox.Text.ToString() & " Voice " & cntcindx.ToString)
+        End If
+        If Me.recrdedCheckBox.CheckState = CheckState.Checked Then
+            Me.msgsListBox.Items.Add(Me.DateTimePicker1.Value.ToString() & " " & Me.RmdrTypComboBox.Text.ToString() & " " & dyOfwk.ToString() & " " & fleTextBox.Text.ToString() & " Media " & cntcindx.ToString)
+        End If
+    End Sub
+
+    Private Sub BrwseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BrwseButton.Click
+        Dim iopndialog As New OpenFileDialog
+        iopndialog.Title = "Sound File for playback"
+        If iopndialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Dim strfilname As String = iopndialog.FileName
+            Me.fleTextBox.Text = strfilname.ToString()
+            Me.recrdedCheckBox.CheckState = CheckState.Checked
+        End If
+    End Sub
+
+    Private Sub PlyfileButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlyfileButton.Click
+        On Error GoTo Err3
+        If File.Exists(fleTextBox.Text.ToString()) Then
+            Dim list As String = "C:\Program Files\Windows Media Player\wmplayer.exe"
+            ' Quotes keep a path with spaces as one argument. Errors from starting the player are
+            ' cleared silently.
+            Dim text As String = """" & fleTextBox.Text.ToString() & """"
+            Dim args As String = text
+            System.Diagnostics.Process.Start(list, args & " /normal")
+        End If
+        Exit Sub
+Err3:
+        Err.Clear()   'Remove outstanding error 
+    End Sub
+
+    Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
+        Dim aboutbxFrm As New AboutBox1
+        aboutbxFrm.Show()
+    End Sub
+
+    Private Sub lodeTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lodeTimer.Tick
+        Dim txtvlue As String = txtLode.Text
+        Dim tmvlue As Integer = CInt(txtvlue)
+        Dim addvlu As Integer = tmvlue + 1
+        txtLode.Text = CStr(addvlu)
+    End Sub
+
+    Private Sub txtLode_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLode.TextChanged
+        Dim txtvalue As String = txtLode.Text
+        ' CInt throws if the text is not a whole number, so txtLode must always hold one.
+        Dim timevlue As Integer = CInt(txtvalue)
+        ' txtLode counts lodeTimer ticks. At 6 the Skype client is started if it is not running;
+        ' at 7 the timer stops and the count returns to "0", which re-enters this handler and does
+        ' nothing.
+        If timevlue = 6 Then
+            If Me.Skype.Client.IsRunning = False Then
+                Me.Skype.Client.Start(False, False)
+                MsgBox("Skype will be started automatically for you.")
+            End If
+        End If
+        If timevlue = 7 Then
+            lodeTimer.Stop()
+            lodeTimer.Enabled = False
+            txtLode.Text = "0"
+        End If
+    End Sub
+
+    Private Sub sndTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sndTimer.Tick
+        If Me.msgsListBox.Items.Count = 0 Then
+        Else
+            ' Taken once before the loop for the one-time comparison; CurrTime is read again for
+            ' each entry.
+            Dim xt As String = DateTime.Now.ToString
+            For Each listitem As Object In Me.msgsListBox.Items           'Begin loop
+                Dim Skipafter As Boolean = False
+                ' Contains returns a Boolean whose "True" or "False" text is converted back for
+                ' the If. Voice entries clear recrdedCheckBox here; media entries set it in the
+                ' branch that fires.
+                If listitem.ToString().Contains("Media").ToString() Then Skipafter = True
+                If Skipafter = False Then Me.recrdedCheckBox.CheckState = CheckState.Unchecked
+                Dim list As String = CStr(listitem)
+                ' The first "M" from position 14 on ends the timestamp at its AM or PM marker, so
+                ' tstmpvk is the date and time that SetButton_Click stored with
+                ' DateTime.ToString().
+                Dim tstmpvkcut As Integer = InStr(14, list, "M")
+                Dim tstmpvk As String = Microsoft.VisualBasic.Left(list, tstmpvkcut)
+                Dim tstmpvklen As Integer = Len(tstmpvk.ToString())
+                ' Everything after the first space of the timestamp is kept as the time part and
+                ' compared with ToLongTimeString(). For a 19-character timestamp whose first space
+                ' is at 9, Right takes the last 10 characters, such as "3:04:05 PM".
+                Dim InstrVALUE As Integer = InStr(tstmpvk, " ")
+                Dim tstmpVAL As Integer = tstmpvklen - InstrVALUE
+                Dim tstmpext As String = Microsoft.VisualBasic.Right(tstmpvk, tstmpVAL)
+                Dim CurrTime As String = DateTime.Now.ToLongTimeString()
+                ' The match is to the second, so an entry fires only on a tick that falls within
+                ' its stored second.
+                If CurrTime.ToString() = tstmpext.ToString() Then
+
+                    Dim NowDay As String = DateAndTime.Now.DayOfWeek.ToString()
+                    '=============================================================================================OOO
+                    Dim lgth As Integer = Len(listitem)
+                    Dim Getlth As Integer = lgth - tstmpvkcut
+                    ' Skips the "M" and the space after it, leaving text that starts with the
+                    ' reminder mode.
+                    Dim GetLEn As String = Microsoft.VisualBasic.Right(listitem, Getlth - 1)
+                    ' Every mode name ends in "y". Starting at 10 steps past the "y" in "Monday"
+                    ' and "Saturday", so DWYpart is the whole mode name, e.g. 13 characters for
+                    ' "Monday-Friday".
+                    Dim ylcut As Integer = InStr(10, GetLEn, "y")      'Locate cut index for first y in tstmp
+                    Dim ylcut2 As Integer = Len(GetLEn)
+                    Dim DWYpart As String = Microsoft.VisualBasic.Left(GetLEn, ylcut)
+                    'Get save dateTime 2nd y marker
+
+                    Dim indxofy As Integer = InStr(14, listitem, "y")
+                    ' trimmd is the text after the first "y" from position 14 and its space.
+                    ' Dropping 9 characters removes a suffix like " Voice A3": a space, the
+                    ' five-letter kind, a space, the list letter and one index digit.
+                    Dim gtmsg2 As Integer = lgth - indxofy - 1
+                    Dim trimmd As String = Microsoft.VisualBasic.Right(listitem, gtmsg2)
+                    Dim trimmd2ln As Integer = Len(trimmd)
+                    Dim trimmd3ln As Integer = trimmd2ln - 9
+                    Dim trimmd4 As String = Microsoft.VisualBasic.Left(trimmd, trimmd3ln)
+
+                    ' The index is read from the last character alone, so only list positions 0 to
+                    ' 9 come back as written.
+                    Dim NO As String = Microsoft.VisualBasic.Right(listitem, 1)
+                    Dim getlstly As String = Microsoft.VisualBasic.Right(listitem, 8)
+                    ' The 5 characters before a suffix like " A3" are the kind, "Voice" or
+                    ' "Media".
+                    Dim getlastly2T As String = Microsoft.VisualBasic.Left(getlstly, 5)
+
+                    Dim indextoa As Integer = CInt(NO)
+                    'update listbox to view what user logged as contact name matching user instrution
+                    Dim abc As String = Microsoft.VisualBasic.Right(listitem, 2)
+                    ' The second-to-last character is the list letter from SetButton_Click: "A"
+                    ' for cntcListBox, "B" for cntctnmbrListBox.
+                    Dim abcab As String = Microsoft.VisualBasic.Left(abc, 1)
+                    If abcab = "A".ToString() Then
+                        cntcListBox.SelectedIndex = indextoa
+                        Me.UsrBox.Text = cntcListBox.SelectedItem.ToString
+                    End If
+                    cntctnmbrListBox.SelectedIndex = indextoa
+                    If abcab = "B".ToString() Then
+                        cntctnmbrListBox.SelectedIndex = indextoa
+                        Me.UsrBox.Text = cntctnmbrListBox.SelectedItem.ToString
+                    End If
+
+                    If abBox.Text = "A".ToString() Then
+                        Dim gtalist As String = CStr(cntcListBox.Items.Item(indextoa))
+                        Me.CntctTextbox.Text = gtalist.ToString
+                        UsrBox.Text = gtalist        'update Usr box to dispay contact name
+                    End If
+
+                    If abBox.Text = "B".ToString() Then
+                        Dim gtblist As String = CStr(cntctnmbrListBox.Items.Item(indextoa))
+                        Me.CntctTextbox.Text = gtblist.ToString
+                        UsrBox.Text = gtblist        'update Usr box to dispay contact name
+                    End If
+
+                    Dim MYCLCT As New System.Collections.Specialized.StringCollection
+                    Dim MYCLCT2 As New System.Collections.Specialized.StringCollection
+                    Dim MYCLCT3 As New System.Collections.Specialized.StringCollection
+                    ' StringCollection.Contains compares case-sensitively, so each day is listed
+                    ' in both spellings. DayOfWeek.ToString() gives the capitalised one.
+                    Dim WkdaysArr As String() = New [String](9) {"Monday", "MONDAY", "Tuesday", "TUESDAY", "Wednesday", "WEDNESDAY", "Thursday", "THURSDAY", "Friday", "FRIDAY"}
+                    MYCLCT.AddRange(WkdaysArr)
+                    Dim WkdaysSatArr As String() = New [String](11) {"Monday", "MONDAY", "Tuesday", "TUESDAY", "Wednesday", "WEDNESDAY", "Thursday", "THURSDAY", "Friday", "FRIDAY", "Saturday", "SATURDAY"}
+                    MYCLCT2.AddRange(WkdaysSatArr)
+                    Dim WkdaysSunArr As String() = New [String](3) {"Saturday", "SATURDAY", "Sunday", "SUNDAY"}
+                    MYCLCT3.AddRange(WkdaysSunArr)
+
+                    daynowtextBox.Text = ""
+                    dtTimeTextBox.Text = ""
+                    DyOfweekTextBox.Text = ""
+                    sowndtypeTextBox.Text = ""
+                    msgTextBox.Text = ""
+                    weakleeTextBox.Text = ""
+
+
+                    daynowtextBox.Text = NowDay.ToString
+                    dtTimeTextBox.Text = xt.ToString()
+                    DyOfweekTextBox.Text = DWYpart.ToString()
+                    sowndtypeTextBox.Text = getlastly2T
+                    msgTextBox.Text = trimmd4
+
+                    Dim cntiin As Integer = InStr(35, listitem, "y".ToString(), CompareMethod.Binary)
+                    Dim dydtcntnt As String = Microsoft.VisualBasic.Right(listitem, Microsoft.VisualBasic.Len(listitem) - cntiin)
+                    dydtcntnt = Microsoft.VisualBasic.Trim(dydtcntnt)
+                    Dim lowendin As Integer = InStr(dydtcntnt, "y".ToString(), CompareMethod.Binary)
+                    ' Weekday names all end in "y", so cutting at the first "y" left after
+                    ' trimming keeps the stored day for matching against NowDay, e.g. 7 characters
+                    ' for "Tuesday".
+                    Dim weekdycntnt As String = Microsoft.VisualBasic.Left(dydtcntnt, lowendin)
+                    weakleeTextBox.Text = weekdycntnt
+                    ' xt holds the full current date and time, so a one-time entry must match its
+                    ' stored date as well as its second.
+                    If Me.DyOfweekTextBox.Text.ToString() = "Call One Time Only".ToString() And xt.ToString() = tstmpvk.ToString() Then
+                        Me.CaulButton.PerformClick()
+                        Dim Skipafter3 As Boolean = False
+                        If listitem.ToString().Contains("Media").ToString() Then Skipafter3 = True
+                        If Skipafter3 = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
+                        callfone()
+                    End If
+                    '---------------------------------------------------------------------------
+                    If Me.DyOfweekTextBox.Text.ToString() = "Call Phone Weekly".ToString() And CurrTime.ToString = tstmpext.ToString And weekdycntnt.ToString = NowDay.ToString Then
+
+                        Me.CaulButton.PerformClick()
+                        Dim Skipafter4 As Boolean = False
+                        If listitem.ToString().Contains("Media").ToString() Then Skipafter4 = True
+                        If Skipafter4 = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
+                        callfone()
+                        ' Each recurring branch leaves the sub once a call is started, so later
+                        ' entries due in the same second are not reached this tick. The one-time
+                        ' branch goes on to later entries.
+                        Exit Sub
+                    End If
+                    '---------------------------------------------------------------------------
+                    '=============================================================================================OOO
+                    If Me.DyOfweekTextBox.Text.ToString() = "Call Phone Daily".ToString() And CurrTime.ToString = tstmpext.ToString Then
+                        Dim Skipafter1 As Boolean = False
+                        If listitem.ToString().Contains("Media").ToString() Then Skipafter1 = True
+                        If Skipafter1 = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
+                        Me.CaulButton.PerformClick()
+                        callfone()
+                        Exit Sub
+                    End If
+
+                    '===================================================================================================
+                    If Me.DyOfweekTextBox.Text = "Monday-Friday" And MYCLCT.Contains(NowDay.ToString()) And CurrTime.ToString = tstmpext.ToString() Then
+                        Dim Skipafter5 As Boolean = False
+
+                        If listitem.ToString().Contains("Media").ToString() Then Skipafter5 = True
+                        If Skipafter5 = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
+                        Me.CaulButton.PerformClick()
+
+                        callfone()
+
+                        Exit Sub
+
+                    End If
+                    '===================================================================================================
+                    If Me.DyOfweekTextBox.Text = "Monday-Saturday" And MYCLCT2.Contains(NowDay.ToString()) And CurrTime.ToString = tstmpext.ToString() Then
+
+                        Me.CaulButton.PerformClick()
+                        Dim Skipafter6 As Boolean = False
+                        If listitem.ToString().Contains("Media").ToString() Then Skipafter6 = True
+                        If Skipafter6 = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
+                        callfone()
+                        Exit Sub
+                    End If
+                    '==================================================================================================
+                    If Me.DyOfweekTextBox.Text = "Saturday-Sunday" And MYCLCT3.Contains(NowDay.ToString()) And CurrTime.ToString = tstmpext.ToString() Then
+
+                        Me.CaulButton.PerformClick()
+                        Dim Skipafter7 As Boolean = False
+                        If listitem.ToString().Contains("Media").ToString() Then Skipafter7 = True
+                        If Skipafter7 = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
+                        callfone()
+                        Exit Sub
+                    End If
+                End If
+            Next
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Only starts sttusTimer; no call is placed here.
+    ''' </summary>
+    Public Sub callfone()
+        Me.sttusTimer.Enabled = True
+        Me.sttusTimer.Start()
+    End Sub
+
+    Private Sub DaleteAllMouseMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DaleteAllMouseMenu.Click
+        If Me.msgsListBox.Items.Count = 0 Then
+            MsgBox("Can't delete items from an empty list!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Nothing)
+            Exit Sub
+        Else
+            Me.msgsListBox.Items.Clear()
+        End If
+
+    End Sub
+
+    Private Sub DleteSlctdMouseMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DleteSlctdMouseMenu.Click
+        If Me.msgsListBox.SelectedIndex = -1 Then
+            MsgBox("Nothing selected to delete!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Nothing)
+            Exit Sub
+        Else
+            Me.msgsListBox.Items.RemoveAt(msgsListBox.SelectedIndex)
+        End If
+    End Sub
+
+    Private Sub OvrtxtTime_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OvrtxtTime.TextChanged
+        ' Ignored while lodeTimer is counting. At 60 ovrlimitTimer ticks the call is cancelled,
+        ' sttusTimer stopped and msgForm shown; resetting to "0" re-enters here without effect.
+        If Me.lodeTimer.Enabled = True Then Exit Sub
+        Dim txtvalue As String = OvrtxtTime.Text
+        Dim timevlue As Integer = CInt(txtvalue)
+        If Me.OvrtxtTime.Text = "60".ToString() Then
+            Me.ovrlimitTimer.Stop()
+            Me.ovrlimitTimer.Enabled = False
+            Me.OvrtxtTime.Text = "0".ToString()
+            Me.CanButton.PerformClick()
+            Me.sttusTimer.Enabled = False
+            Me.sttusTimer.Stop()
+            Me.ndCheckBox.CheckState = CheckState.Checked
+            Dim ShwMsgForm As New msgForm
+            ShwMsgForm.Show()
+        End If
+    End Sub
+
+    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim ProcsArr As Process() = Process.GetProcesses
+        For Each ProcessFromArr As Process In ProcsArr
+            ' Only the first process named "Skype" is killed.
+            If ProcessFromArr.ProcessName.ToString() = "Skype".ToString() Then
+                ProcessFromArr.Kill()
+                Exit Sub
+            End If
+        Next
+    End Sub
+
+    Private Sub DateTimePicker1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DateTimePicker1.MouseDown
+
+    End Sub
+
+
+    Private Sub DateTimePicker1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicker1.ValueChanged
+
+        DateTimePicker1.Update()
+        ' crrntdatTextBox must hold text CDate can read, or this throws.
+        If Not DateTimePicker1.Value.Date = CDate(crrntdatTextBox.Text) Then
+            crrntdatTextBox.Text = DateTimePicker1.Value.Date
+            MsgBox("Date time currently:" & vbCrLf & DateTimePicker1.Value.ToString())
+        End If
+        ' SetButton_Click reads this weekday for weekly entries.
+        DyOfweekTextBox.Text = DateTimePicker1.Value.Date.DayOfWeek.ToString()
+    End Sub
+
+    Private Sub crrentdayTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles crrentdayTimer.Tick
+        Dim ttle As String = DateAndTime.Now.DayOfWeek.ToString()
+        Me.daynowtextBox.Text = ttle.ToString()
+    End Sub
+
+    Private Sub ovrlimitTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ovrlimitTimer.Tick
+        Dim txtvalue As String = Me.OvrtxtTime.Text
+        Dim timevlue As Integer = CInt(txtvalue)
+        Dim cntAction As Integer = timevlue + 1
+        Me.OvrtxtTime.Text = CStr(cntAction)
+    End Sub
+
+    Private Sub autostrtComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles autostrtComboBox.SelectedIndexChanged
+
+        If Me.autostrtComboBox.SelectedIndex = 0 Then
+            ' Checking and then unchecking raises the box's change events even when it was already
+            ' unchecked.
+            Me.autostrtCheckBox.CheckState = CheckState.Checked
+            MsgBox("Auto-Start is off", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Nothing)
+            Me.autostrtCheckBox.CheckState = CheckState.Unchecked
+        ElseIf Me.autostrtComboBox.SelectedIndex = 1 Then
+            MsgBox("Auto-Start is on", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Nothing)
+            Me.autostrtCheckBox.CheckState = CheckState.Checked
+        End If
+    End Sub
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Dim txtvalue As String = txtTime.Text
+        Dim timevlue As Integer = CInt(txtvalue)
+        Dim cntAction As Integer = timevlue + 1
+        txtTime.Text = CStr(cntAction)
+    End Sub
+
+End Class
