@@ -36,6 +36,7 @@ Partial Class Form2
         Me.WindowsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AutoStartToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.autostrtComboBox = New System.Windows.Forms.ToolStripComboBox()
+        Me.MessageToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.adcntctsButton = New System.Windows.Forms.Button()
         Me.cntctnmbrListBox = New System.Windows.Forms.ListBox()
@@ -148,7 +149,7 @@ Partial Class Form2
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StartToolStripMenuItem, Me.ToolStripMenuItem1, Me.ToolStripMenuItem2, Me.HelpToolStripMenuItem, Me.WindowsToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StartToolStripMenuItem, Me.ToolStripMenuItem1, Me.ToolStripMenuItem2, Me.HelpToolStripMenuItem, Me.WindowsToolStripMenuItem, Me.MessageToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1382, 24)
@@ -286,6 +287,12 @@ Partial Class Form2
         Me.autostrtComboBox.Name = "autostrtComboBox"
         Me.autostrtComboBox.Size = New System.Drawing.Size(121, 23)
         Me.autostrtComboBox.Text = "Select"
+        '
+        'MessageToolStripMenuItem
+        '
+        Me.MessageToolStripMenuItem.Name = "MessageToolStripMenuItem"
+        Me.MessageToolStripMenuItem.Size = New System.Drawing.Size(65, 20)
+        Me.MessageToolStripMenuItem.Text = "Message"
         '
         'PictureBox1
         '

@@ -120,7 +120,7 @@ NextCheck:
             End If
         Next
     End Sub
-    Public Sub Skype_CallStatus(ByVal pCall As SKYPE4COMLib.Call, ByVal Status As SKYPE4COMLib.TCallStatus)
+    Public Sub Skype_CallStatus(ByVal pCall As SKYPE4COMLib.Call, ByVal Status As SKYPE4COMLib.TCallStatus) Handles Skype.CallStatus
 
         ' Busy, finished, refused, cancelled, failed and remote hold all hang up through
         ' CanButton.

@@ -296,7 +296,7 @@ exit1:
 exit1:
     End Sub
 
-    Private Sub MessageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MessageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MessageToolStripMenuItem.Click
         Dim M As MsgFrm = New MsgFrm
         M.Show()
     End Sub

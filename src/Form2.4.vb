@@ -67,7 +67,7 @@ Err2:
     End Sub
 
     Private Sub EdtLstMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EdtLstMenu.Click
-        ' "0" in abBox means no entry is chosen; lowercase "a" and "b" name the list being edited.
+        ' "0" in abBox means no entry is chosen; "A" and "B" name the list being edited.
         If abBox.Text = "0".ToString() Then
             MsgBox("You must select a entry to edit first!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Nothing)
             Exit Sub
@@ -75,11 +75,11 @@ Err2:
         ' The form is shown before its fields are filled; ndxBox carries the selected index.
         Dim editntry As New EdtNtry
         editntry.Show()
-        If abBox.Text = "a".ToString() Then
+        If abBox.Text = "A".ToString() Then
             editntry.theoldntryTextBox.Text = CStr(cntcListBox.Items.Item(cntcListBox.SelectedIndex))
             editntry.ndxBox.Text = cntcListBox.SelectedIndex.ToString()
         End If
-        If abBox.Text = "b".ToString() Then
+        If abBox.Text = "B".ToString() Then
             editntry.theoldntryTextBox.Text = CStr(cntctnmbrListBox.Items.Item(cntctnmbrListBox.SelectedIndex))
             editntry.ndxBox.Text = cntctnmbrListBox.SelectedIndex.ToString()
         End If

@@ -28,9 +28,9 @@ Partial Public Class Form2
             & "Please register online to continue uninterrupted" & vbCr & "without having to restart Skype Call Reminder in" & vbCr _
             & "the future for a better user experience. Sorry for" & vbCr _
             & "the inconvenience of having to close the program now.")
-            If seconds >= 930 Then
-                End
-            End If
+        End If
+        If seconds >= 930 Then
+            End
         End If
     End Sub
 

@@ -95,5 +95,6 @@ Partial Class Form2
     Friend WithEvents ContctUsMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents ndCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents MessageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
 End Class
