@@ -37,7 +37,7 @@ Namespace SKYPE4COMLib
 
     Public Class [Call]
         Private ReadOnly owner As Skype
-        Private ReadOnly target As String
+        Friend ReadOnly target As String
         ' Rings at the first tick and is answered at the second.
         Private WithEvents progress As New Windows.Forms.Timer With {.Interval = 1000}
         Private answered As Boolean
@@ -60,9 +60,6 @@ Namespace SKYPE4COMLib
             owner.ChangeStatus(Me, TCallStatus.clsFinished)
         End Sub
 
-        Public Overrides Function ToString() As String
-            Return target
-        End Function
     End Class
 
     Public Class CallCollection
@@ -176,7 +173,7 @@ Namespace SKYPE4COMLib
         End Sub
 
         Friend Sub ChangeStatus(ByVal pCall As [Call], ByVal Status As TCallStatus)
-            Say("call to " & pCall.ToString() & ": " & Status.ToString())
+            Say("call to " & pCall.target & ": " & Status.ToString())
             RaiseEvent CallStatus(pCall, Status)
         End Sub
 
