@@ -40,7 +40,7 @@ Public Module ChildProcess
         Dim main As Form2 = Shown()
         main.txtTime.Text = "899"
         WorkFor(2)
-        Console.WriteLine(String.Join("|", boxes.Shown))
+        Assert.Equal("Sorry. Skype Call Reminder has to close now.", boxes.Shown.Last().Split(vbCr)(0))
         main.txtTime.Text = "928"
         WorkFor(4)
     End Sub
@@ -54,6 +54,6 @@ Public Module ChildProcess
             unlock.Button1.PerformClick()
         Next
         WorkFor(1)
-        Console.WriteLine("secure1 open: " & Application.OpenForms.OfType(Of secure1).Any())
+        Assert.Empty(Application.OpenForms.OfType(Of secure1))
     End Sub
 End Module

@@ -1,4 +1,5 @@
 Imports System.IO
+Imports Microsoft.Win32
 Imports Skype_Call_Reminder
 
 Public Class StartTests
@@ -37,5 +38,37 @@ Public Class StartTests
         Assert.Equal({"Alice Kay", "Bob Phone"}, names)
         Assert.Contains("English_(America)", voices)
         Assert.Equal(Net.Dns.GetHostByName(Net.Dns.GetHostName()).AddressList(0).ToString(), address)
+    End Sub
+
+    <Fact>
+    Public Sub WithoutAUserKeyTheProgramAsksToContinueUnregistered()
+        Registry.CurrentUser.DeleteSubKeyTree(UserKey, False)
+        Dim main As Form2 = MainWindow()
+        main.txtTime.Text = "4"
+        Assert.True(WaitFor(Function() Boxes.Shown.Any(), 3))
+        Assert.Equal({"No program key found! Are you sure you want to" & vbCr & "continue unregistered? You can register online instantly."}, Boxes.Shown)
+    End Sub
+
+    <Fact>
+    Public Sub WithAUserKeyTheLicenceLookupRefusesAndRegisteredFeaturesStayLocked()
+        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey(UserKey)
+            key.SetValue("theuseris", "JaneDoe")
+        End Using
+        Try
+            Dim main As Form2 = MainWindow()
+            main.txtTime.Text = "4"
+            Assert.True(WaitFor(Function() Boxes.Shown.Any(), 3))
+            Assert.Equal("JaneDoe.txt", main.localregval.Text)
+            Assert.False(main.paidBox.Checked)
+            main.SavCrrntMenu.PerformClick()
+            Assert.Equal({"Error", "You must register to access this feature."}, Boxes.Shown)
+        Finally
+            Registry.CurrentUser.DeleteSubKeyTree(UserKey, False)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UnregisteredProgramSaysAt900ThatItClosesAndEndsAt930()
+        Assert.Equal(0, RunChild("UnregisteredAt930"))
     End Sub
 End Class

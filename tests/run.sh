@@ -8,4 +8,4 @@ cp stubs/wmplayer.exe "/Program Files/Windows Media Player/wmplayer.exe"
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net452/xunit.console.exe"
 export HOME="$(mktemp -d)" LANG=en_US.UTF-8
 cd tests/bin/Debug/net48
-xvfb-run -a -s "-screen 0 1600x1000x24" mono "$runner" SkypeCallReminder.Tests.exe -parallel none "$@"
+xvfb-run -a -s "-screen 0 1600x1000x24" mono "$runner" SkypeCallReminder.Tests.exe -parallel none -noshadow "$@"

@@ -1,0 +1,86 @@
+Imports Skype_Call_Reminder
+
+Public Class ReminderTests
+    Inherits WindowTest
+
+    <Fact>
+    Public Sub SetNeedsRegistrationAndEachFieldThenAddsVoiceMediaAndWeeklyReminders()
+        Dim main As Form2 = WithContacts()
+        main.SetButton.PerformClick()
+        main.paidBox.Checked = True
+        main.SetButton.PerformClick()
+        Pick(main.cntctnmbrListBox, 0)
+        main.SetButton.PerformClick()
+        main.RmdrTypComboBox.SelectedItem = "Call Phone Daily"
+        main.SetButton.PerformClick()
+        main.recrdedCheckBox.Checked = True
+        main.SetButton.PerformClick()
+        Assert.Equal({"You must register to access this feature.", "No contact selected to call", "Please select reminder mode first under Remind Me.",
+                      "Enter text message to read first!", "Select media to playback first!"}, Boxes.Shown)
+        Assert.Empty(main.msgsListBox.Items)
+
+        Dim at As String = main.DateTimePicker1.Value.ToString()
+        main.fleTextBox.Text = "/tmp/greeting.wav"
+        main.SetButton.PerformClick()
+        main.recrdedCheckBox.Checked = False
+        main.voicebox.Text = "hello"
+        main.SetButton.PerformClick()
+        main.DateTimePicker1.Value = main.DateTimePicker1.Value.AddDays(1)
+        Dim weekly As Date = main.DateTimePicker1.Value
+        main.RmdrTypComboBox.SelectedItem = "Call Phone Weekly"
+        main.SetButton.PerformClick()
+
+        Assert.Equal({at & " Call Phone Daily /tmp/greeting.wav Media B0",
+                      at & " Call Phone Daily hello Voice B0",
+                      weekly.ToString() & " Call Phone Weekly " & weekly.DayOfWeek.ToString() & " hello Voice B0"}, Items(main.msgsListBox))
+    End Sub
+
+    <Fact>
+    Public Sub DueReminderCallsForItsModeOnlyOnAFittingDay()
+        Dim main As Form2 = WithContacts()
+        Dim today As DayOfWeek = Now.DayOfWeek
+        Dim cases = {("Call One Time Only", "", 0, True), ("Call One Time Only", "", -1, False),
+                     ("Call Phone Daily", "", 0, True),
+                     ("Call Phone Weekly", today.ToString() & " ", 0, True), ("Call Phone Weekly", Now.AddDays(1).DayOfWeek.ToString() & " ", 0, False),
+                     ("Monday-Friday", "", 0, today >= DayOfWeek.Monday And today <= DayOfWeek.Friday),
+                     ("Monday-Saturday", "", 0, today <> DayOfWeek.Sunday),
+                     ("Saturday-Sunday", "", 0, today = DayOfWeek.Saturday Or today = DayOfWeek.Sunday)}
+        For Each reminder In cases
+            Dim calls As Integer = Said().Count(Function(l) l = "[Skype stand-in] call placed to Alice Kay")
+            Dim due As Date = Now.AddSeconds(1).AddMilliseconds(-Now.Millisecond)
+            main.msgsListBox.Items.Add(due.AddDays(reminder.Item3).ToString() & " " & reminder.Item1 & " " & reminder.Item2 & "hello Voice B0")
+            WaitFor(Function() Now >= due.AddSeconds(1))
+            Dim placed As Boolean = Said().Count(Function(l) l = "[Skype stand-in] call placed to Alice Kay") > calls
+            Assert.True(placed = reminder.Item4, reminder.ToString())
+            Do While main.Skype.ActiveCalls.Count > 0
+                main.Skype.ActiveCalls.Item(1).Finish()
+            Loop
+            main.msgsListBox.Items.Clear()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub DeleteSelectedAndDeleteAllRemindersWithTheirMessages()
+        Dim main As Form2 = MainWindow()
+        main.DaleteAllMouseMenu.PerformClick()
+        main.DleteSlctdMouseMenu.PerformClick()
+        main.msgsListBox.Items.AddRange({"1/5/2026 1:02:03 AM Call Phone Daily one Voice B0", "1/5/2026 1:02:04 AM Call Phone Daily two Voice B0", "1/5/2026 1:02:05 AM Call Phone Daily three Voice B0"})
+        main.DleteSlctdMouseMenu.PerformClick()
+        main.msgsListBox.SelectedIndex = 1
+        main.DleteSlctdMouseMenu.PerformClick()
+        Assert.Equal({"1/5/2026 1:02:03 AM Call Phone Daily one Voice B0", "1/5/2026 1:02:05 AM Call Phone Daily three Voice B0"}, Items(main.msgsListBox))
+        main.DaleteAllMouseMenu.PerformClick()
+        Assert.Empty(main.msgsListBox.Items)
+        Assert.Equal({"Can't delete items from an empty list!", "Nothing selected to delete!", "Nothing selected to delete!"}, Boxes.Shown)
+    End Sub
+
+    <Fact>
+    Public Sub PickingAnotherDayShowsTheDateTimeAndKeepsItsWeekday()
+        Dim main As Form2 = MainWindow()
+        main.DateTimePicker1.Value = main.DateTimePicker1.Value.Date.AddHours(9)
+        Assert.Empty(Boxes.Shown)
+        main.DateTimePicker1.Value = main.DateTimePicker1.Value.AddDays(2)
+        Assert.Equal({"Date time currently:" & vbCrLf & main.DateTimePicker1.Value.ToString()}, Boxes.Shown)
+        Assert.Equal(main.DateTimePicker1.Value.DayOfWeek.ToString(), main.DyOfweekTextBox.Text)
+    End Sub
+End Class
