@@ -7,17 +7,20 @@ Namespace System.Speech.Synthesis
 
     Public Class VoiceInfo
         Public ReadOnly Property Name As String
+        ' espeak-ng's voice file, which its -v takes for every voice, names with brackets too.
+        Friend ReadOnly File As String
 
-        Friend Sub New(ByVal name As String)
+        Friend Sub New(ByVal name As String, ByVal file As String)
             Me.Name = name
+            Me.File = file
         End Sub
     End Class
 
     Public Class InstalledVoice
         Public ReadOnly Property VoiceInfo As VoiceInfo
 
-        Friend Sub New(ByVal name As String)
-            VoiceInfo = New VoiceInfo(name)
+        Friend Sub New(ByVal name As String, ByVal file As String)
+            VoiceInfo = New VoiceInfo(name, file)
         End Sub
     End Class
 
@@ -31,10 +34,11 @@ Namespace System.Speech.Synthesis
 
         ''' <summary>Fails for a name that is not installed.</summary>
         Public Sub SelectVoice(ByVal name As String)
-            If Not Voices("--voices").Any(Function(v) v.VoiceInfo.Name = name) Then
+            Dim installed As InstalledVoice = Voices("--voices").FirstOrDefault(Function(v) v.VoiceInfo.Name = name)
+            If installed Is Nothing Then
                 Throw New ArgumentException("No installed voice is named " & name)
             End If
-            voice = name
+            voice = installed.VoiceInfo.File
         End Sub
 
         ''' <summary>Speaks with the selected voice and returns at once.</summary>
@@ -44,14 +48,16 @@ Namespace System.Speech.Synthesis
             Process.Start(New ProcessStartInfo("espeak-ng", args) With {.UseShellExecute = False})
         End Sub
 
-        ' "espeak-ng --voices" prints a heading, then a voice a line; the fourth column is its name.
+        ' "espeak-ng --voices" prints a heading, then a voice a line; the fourth column is its name,
+        ' the fifth its file.
         Private Shared Function Voices(ByVal listing As String) As ReadOnlyCollection(Of InstalledVoice)
             Dim start As New ProcessStartInfo("espeak-ng", listing) With {.UseShellExecute = False, .RedirectStandardOutput = True}
             Dim found As New List(Of InstalledVoice)
             Using espeak As Process = Process.Start(start)
                 For Each line As String In espeak.StandardOutput.ReadToEnd().Split(ControlChars.Lf).Skip(1)
                     Dim columns() As String = line.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
-                    If columns.Length > 3 Then found.Add(New InstalledVoice(columns(3)))
+                    ' MBROLA voices ("mb/...") need voice data that is not installed.
+                    If columns.Length > 4 AndAlso Not columns(4).StartsWith("mb/") Then found.Add(New InstalledVoice(columns(3), columns(4)))
                 Next
                 espeak.WaitForExit()
             End Using

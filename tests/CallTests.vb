@@ -77,7 +77,8 @@ Public Class CallTests
         main.Skype.PlaceCall("alice.k", "", "", "")
         Assert.True(WaitFor(Function() main.ovrlimitTimer.Enabled, 10))
         Assert.True(WaitFor(Function() Ran("espeak-ng").Any(Function(l) l.EndsWith("Your appointment is at noon")), 10))
-        Assert.Equal("espeak-ng -v " & main.VoisisComboBox.Text & " Your appointment is at noon", Ran("espeak-ng").Last())
+        Assert.Equal("English_(Great_Britain)", main.VoisisComboBox.Text)
+        Assert.Equal("espeak-ng -v gmw/en Your appointment is at noon", Ran("espeak-ng").Last())
     End Sub
 
     <Fact>
@@ -89,7 +90,7 @@ Public Class CallTests
         main.Skype_CallStatus(main.Skype.PlaceCall("alice.k", "", "", ""), TCallStatus.clsInProgress)
         Assert.True(Threading.SpinWait.SpinUntil(Function() File.Exists("wmplayer.log"), 5000))
         Assert.Equal({"[Windows Media Player stand-in] asked to play: " & Path.GetFullPath("greeting.wav") & " /normal"}, File.ReadAllLines("wmplayer.log"))
-        Assert.Empty(Ran("espeak-ng").Where(Function(l) Not l.StartsWith("espeak-ng --voices")))
+        Assert.Empty(Ran("espeak-ng"))
     End Sub
 
     <Fact>

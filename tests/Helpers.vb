@@ -62,12 +62,11 @@ Public MustInherit Class WindowTest
 
     Shared Sub New()
         Dim bin As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "scr-tests", "bin")).FullName
-        For Each command As String In {"shutdown", "espeak-ng"}
-            Dim script As String = Path.Combine(bin, command)
-            File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo """ & command & " $*"" >> '" & Commands & "'" & vbLf &
-                              If(command = "espeak-ng", "exec /usr/bin/espeak-ng ""$@"" 2>/dev/null" & vbLf, ""))
-            Process.Start("chmod", "+x """ & script & """").WaitForExit()
-        Next
+        ' espeak-ng lists its voices as it is; what it speaks is recorded once it has said it.
+        File.WriteAllText(Path.Combine(bin, "espeak-ng"), "#!/bin/sh" & vbLf & "[ ""${1#--voices}"" != ""$1"" ] && exec /usr/bin/espeak-ng ""$@""" & vbLf &
+                          "/usr/bin/espeak-ng --stdout ""$@"" > /dev/null && echo ""espeak-ng $*"" >> '" & Commands & "'" & vbLf)
+        File.WriteAllText(Path.Combine(bin, "shutdown"), "#!/bin/sh" & vbLf & "echo ""shutdown $*"" >> '" & Commands & "'" & vbLf)
+        Process.Start("chmod", "+x """ & bin & "/espeak-ng"" """ & bin & "/shutdown""").WaitForExit()
         Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
     End Sub
 

@@ -11,7 +11,7 @@ Public Class MessageTests
         main.VoisisComboBox.SelectedItem = "English_(America)"
         main.voicebox.Text = "Call your mother"
         main.PlyvoiceButton.PerformClick()
-        Assert.True(WaitFor(Function() Ran("espeak-ng").Contains("espeak-ng -v English_(America) Call your mother"), 5))
+        Assert.True(WaitFor(Function() Ran("espeak-ng").Contains("espeak-ng -v gmw/en-US Call your mother"), 5))
     End Sub
 
     <Fact>
@@ -43,7 +43,7 @@ Public Class MessageTests
         message.ToolStripComboBox1.SelectedItem = "English_(Great_Britain)"
         message.TextBox1.Text = "Time for lunch"
         message.PlyButton.PerformClick()
-        Assert.True(WaitFor(Function() Ran("espeak-ng").Contains("espeak-ng -v English_(Great_Britain) Time for lunch"), 5))
+        Assert.True(WaitFor(Function() Ran("espeak-ng").Contains("espeak-ng -v gmw/en Time for lunch"), 5))
 
         message.ToolStripComboBox1.Text = "No Such Voice"
         message.PlyButton.PerformClick()
