@@ -562,7 +562,9 @@ err1:
 err1:
         Err.Clear()
 
-        ' Any failure here, including having no call to end, restarts the whole application.
+        ' Any failure here, including having no call to end, restarts the whole application;
+        ' ndCheckBox lets the window close without the exit prompt, as before the restart notice.
+        ndCheckBox.CheckState = CheckState.Checked
         Application.Restart()
 
     End Sub
