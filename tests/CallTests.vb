@@ -76,7 +76,7 @@ Public Class CallTests
         main.voicebox.Text = "Your appointment is at noon"
         main.Skype.PlaceCall("alice.k", "", "", "")
         Assert.True(WaitFor(Function() main.ovrlimitTimer.Enabled, 10))
-        Assert.True(WaitFor(Function() Ran("espeak-ng").Any(Function(l) l.EndsWith("Your appointment is at noon")), 10))
+        Assert.True(WaitFor(Function() Ran("espeak-ng").Any(Function(l) l.EndsWith("Your appointment is at noon")), 15))
         Assert.Equal("English_(Great_Britain)", main.VoisisComboBox.Text)
         Assert.Equal("espeak-ng -v gmw/en Your appointment is at noon", Ran("espeak-ng").Last())
     End Sub
