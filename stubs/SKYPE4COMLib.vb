@@ -59,7 +59,6 @@ Namespace SKYPE4COMLib
             owner.calls.Remove(Me)
             owner.ChangeStatus(Me, TCallStatus.clsFinished)
         End Sub
-
     End Class
 
     Public Class CallCollection
