@@ -19,14 +19,6 @@ Public Module ChildProcess
         Return main
     End Function
 
-    Private Sub WorkFor(ByVal seconds As Double)
-        Dim until As Date = Now.AddSeconds(seconds)
-        Do Until Now > until
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-    End Sub
-
     ''' <summary>Deletes the first reminder, then Call > Exit, Yes.</summary>
     Public Sub ExitYes(ByVal boxes As Answerer)
         Dim main As Form2 = Shown()
@@ -39,10 +31,10 @@ Public Module ChildProcess
     Public Sub UnregisteredAt930(ByVal boxes As Answerer)
         Dim main As Form2 = Shown()
         main.txtTime.Text = "899"
-        WorkFor(2)
+        WindowTest.WaitFor(Function() False, 2)
         Assert.Equal("Sorry. Skype Call Reminder has to close now.", boxes.Shown.Last().Split(vbCr)(0))
         main.txtTime.Text = "928"
-        WorkFor(4)
+        WindowTest.WaitFor(Function() False, 4)
     End Sub
 
     ''' <summary>Five wrong codes in Unlock.</summary>
@@ -53,7 +45,7 @@ Public Module ChildProcess
         For i As Integer = 1 To 5
             unlock.Button1.PerformClick()
         Next
-        WorkFor(1)
+        WindowTest.WaitFor(Function() False, 1)
         Assert.Empty(Application.OpenForms.OfType(Of secure1))
     End Sub
 End Module

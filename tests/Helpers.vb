@@ -105,7 +105,7 @@ Public MustInherit Class WindowTest
     End Function
 
     ''' <summary>Lets the windows work until the condition holds or the seconds are up.</summary>
-    Protected Shared Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Double = 10) As Boolean
+    Friend Shared Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Double = 10) As Boolean
         Dim until As Date = Now.AddSeconds(seconds)
         Do Until condition() OrElse Now > until
             Application.DoEvents()
@@ -125,6 +125,12 @@ Public MustInherit Class WindowTest
         Return output.ToString().Split({vbLf, vbCr}, StringSplitOptions.RemoveEmptyEntries)
     End Function
 
+    Protected Shared Sub FinishCalls(ByVal main As Form2)
+        Do While main.Skype.ActiveCalls.Count > 0
+            main.Skype.ActiveCalls.Item(1).Finish()
+        Loop
+    End Sub
+
     Protected Shared Sub WriteFriends(ByVal ParamArray friends() As String)
         File.WriteAllLines("friends.txt", friends)
     End Sub
@@ -142,9 +148,7 @@ Public MustInherit Class WindowTest
             Dim main As Form2 = TryCast(window, Form2)
             If main IsNot Nothing Then
                 main.ndCheckBox.Checked = True
-                Do While main.Skype.ActiveCalls.Count > 0
-                    main.Skype.ActiveCalls.Item(1).Finish()
-                Loop
+                FinishCalls(main)
             End If
             window.Dispose()
         Next

@@ -52,9 +52,7 @@ Public Class ReminderTests
             WaitFor(Function() Now >= due.AddSeconds(1))
             Dim placed As Boolean = Said().Count(Function(l) l = "[Skype stand-in] call placed to Alice Kay") > calls
             Assert.True(placed = reminder.Item4, reminder.ToString())
-            Do While main.Skype.ActiveCalls.Count > 0
-                main.Skype.ActiveCalls.Item(1).Finish()
-            Loop
+            FinishCalls(main)
             main.msgsListBox.Items.Clear()
         Next
     End Sub
