@@ -206,12 +206,6 @@ Err3:
             ' each entry.
             Dim xt As String = DateTime.Now.ToString
             For Each listitem As Object In Me.msgsListBox.Items           'Begin loop
-                Dim Skipafter As Boolean = False
-                ' Contains returns a Boolean whose "True" or "False" text is converted back for
-                ' the If. Voice entries clear recrdedCheckBox here; media entries set it in the
-                ' branch that fires.
-                If listitem.ToString().Contains("Media").ToString() Then Skipafter = True
-                If Skipafter = False Then Me.recrdedCheckBox.CheckState = CheckState.Unchecked
                 Dim list As String = CStr(listitem)
                 ' The first "M" from position 14 on ends the timestamp at its AM or PM marker, so
                 ' tstmpvk is the date and time that SetButton_Click stored with
@@ -245,8 +239,11 @@ Err3:
                     Dim DWYpart As String = Microsoft.VisualBasic.Left(GetLEn, ylcut)
                     'Get save dateTime 2nd y marker
 
-                    Dim indxofy As Integer = InStr(14, listitem, "y")
-                    ' trimmd is the text after the first "y" from position 14 and its space.
+                    ' indxofy is the last character of the mode (DWYpart) in listitem; for a weekly
+                    ' entry it moves on to the "y" that ends the stored weekday.
+                    Dim indxofy As Integer = tstmpvkcut + 1 + ylcut
+                    If DWYpart = "Call Phone Weekly".ToString() Then indxofy = InStr(indxofy + 2, listitem, "y")
+                    ' trimmd is the text after indxofy and its space.
                     ' Dropping 9 characters removes a suffix like " Voice A3": a space, the
                     ' five-letter kind, a space, the list letter and one index digit.
                     Dim gtmsg2 As Integer = lgth - indxofy - 1
@@ -398,9 +395,14 @@ Err3:
     End Sub
 
     ''' <summary>
-    ''' Only starts sttusTimer; no call is placed here.
+    ''' Starts sttusTimer; no call is placed here. The firing reminder's message, cut out by
+    ''' sndTimer_Tick, goes where the answered call reads it: a Voice entry's text into voicebox
+    ''' (and recrdedCheckBox cleared), a Media entry's file into fleTextBox.
     ''' </summary>
     Public Sub callfone()
+        If sowndtypeTextBox.Text = "Media".ToString() Then fleTextBox.Text = msgTextBox.Text
+        If sowndtypeTextBox.Text = "Voice".ToString() Then voicebox.Text = msgTextBox.Text
+        If sowndtypeTextBox.Text = "Voice".ToString() Then Me.recrdedCheckBox.CheckState = CheckState.Unchecked
         Me.sttusTimer.Enabled = True
         Me.sttusTimer.Start()
     End Sub

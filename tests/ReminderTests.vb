@@ -1,3 +1,4 @@
+Imports System.IO
 Imports Skype_Call_Reminder
 
 Public Class ReminderTests
@@ -36,7 +37,7 @@ Public Class ReminderTests
     End Sub
 
     <Fact>
-    Public Sub DueReminderCallsForItsModeOnlyOnAFittingDay()
+    Public Sub DueReminderCallsForItsModeOnlyOnAFittingDayAndTheCallHearsItsOwnMessage()
         Dim main As Form2 = WithContacts()
         Dim today As DayOfWeek = Now.DayOfWeek
         Dim cases = {("Call One Time Only", "", 0, True), ("Call One Time Only", "", -1, False),
@@ -45,16 +46,44 @@ Public Class ReminderTests
                      ("Monday-Friday", "", 0, today >= DayOfWeek.Monday And today <= DayOfWeek.Friday),
                      ("Monday-Saturday", "", 0, today <> DayOfWeek.Sunday),
                      ("Saturday-Sunday", "", 0, today = DayOfWeek.Saturday Or today = DayOfWeek.Sunday)}
+        ' The answered call takes seconds, so it is heard out for a daily, a weekly and one range entry.
+        Dim heard As String() = {"Call Phone Daily", "Call Phone Weekly", cases.Skip(5).First(Function(c) c.Item4).Item1}
         For Each reminder In cases
+            Dim message As String = "reminder " & Array.IndexOf(cases, reminder)
+            main.voicebox.Text = "the Voice Message box"
             Dim calls As Integer = Said().Count(Function(l) l = "[Skype stand-in] call placed to Alice Kay")
-            Dim due As Date = Now.AddSeconds(1).AddMilliseconds(-Now.Millisecond)
-            main.msgsListBox.Items.Add(due.AddDays(reminder.Item3).ToString() & " " & reminder.Item1 & " " & reminder.Item2 & "hello Voice B0")
+            Dim due As Date = NextSecond()
+            main.msgsListBox.Items.Add(due.AddDays(reminder.Item3).ToString() & " " & reminder.Item1 & " " & reminder.Item2 & message & " Voice B0")
             WaitFor(Function() Now >= due.AddSeconds(1))
             Dim placed As Boolean = Said().Count(Function(l) l = "[Skype stand-in] call placed to Alice Kay") > calls
             Assert.True(placed = reminder.Item4, reminder.ToString())
+            If placed Then Assert.Equal(message, main.voicebox.Text)
+            If placed AndAlso heard.Contains(reminder.Item1) Then Assert.True(WaitFor(Function() Ran("espeak-ng").Contains("espeak-ng -v gmw/en " & message), 20), message)
             FinishCalls(main)
             main.msgsListBox.Items.Clear()
         Next
+
+        File.WriteAllText("own.wav", "")
+        main.fleTextBox.Text = "other.wav"
+        Dim at As Date = NextSecond()
+        main.msgsListBox.Items.AddRange({at.AddHours(1).ToString() & " Call Phone Daily later Voice B0", at.ToString() & " Call Phone Daily " & Path.GetFullPath("own.wav") & " Media B0"})
+        Assert.True(WaitFor(Function() File.Exists("wmplayer.log"), 20))
+        Assert.Equal({"[Windows Media Player stand-in] asked to play: " & Path.GetFullPath("own.wav") & " /normal"}, File.ReadAllLines("wmplayer.log"))
+    End Sub
+
+    ''' <summary>The start of the next whole second.</summary>
+    Private Shared Function NextSecond() As Date
+        Dim at As Date = Now.AddSeconds(1)
+        Return at.AddMilliseconds(-at.Millisecond)
+    End Function
+
+    <Fact>
+    Public Sub UseRecordedMessageStaysTickedWhileAVoiceReminderWaits()
+        Dim main As Form2 = MainWindow()
+        main.msgsListBox.Items.Add(Now.AddHours(1).ToString() & " Call Phone Daily later Voice B0")
+        main.recrdedCheckBox.Checked = True
+        WaitFor(Function() False, 2.5)
+        Assert.True(main.recrdedCheckBox.Checked)
     End Sub
 
     <Fact>
