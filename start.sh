@@ -9,4 +9,4 @@ dotnet build src/SkypeCallReminder.vbproj -v q -nologo > /dev/null
 mkdir -p "/Program Files/Windows Media Player" run "$HOME/.mono/registry/CurrentUser/software/microsoft/windows/currentversion/run"
 cp stubs/wmplayer.exe "/Program Files/Windows Media Player/wmplayer.exe"
 cd run
-LANG=en_US.UTF-8 exec mono ../src/bin/Debug/net48/SkypeCallReminder.exe
+LANG=en_US.UTF-8 exec mono "../src/bin/Debug/net48/Skype Call Reminder.exe"

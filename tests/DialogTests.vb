@@ -31,7 +31,7 @@ Public Class DialogTests
         Dim main As Form2 = MainWindow()
         main.txtLode.Text = "7"
         main.autostrtComboBox.SelectedIndex = 1
-        Assert.Equal("C:\Program Files\Skype Call Reminder\Skype Call Reminder.exe", Registry.CurrentUser.OpenSubKey(run).GetValue("Skype Call Reminder"))
+        Assert.Equal("C:\Program Files\Skype Call Reminder\" & Path.GetFileName(GetType(Form2).Assembly.Location), Registry.CurrentUser.OpenSubKey(run).GetValue("Skype Call Reminder"))
         main.autostrtComboBox.SelectedIndex = 0
         Assert.Null(Registry.CurrentUser.OpenSubKey(run).GetValue("Skype Call Reminder"))
         Assert.Equal({"Auto-Start is on", "Auto-Start is off"}, Boxes.Shown)
