@@ -401,8 +401,10 @@ Err3:
     ''' </summary>
     Public Sub callfone()
         If sowndtypeTextBox.Text = "Media".ToString() Then fleTextBox.Text = msgTextBox.Text
-        If sowndtypeTextBox.Text = "Voice".ToString() Then voicebox.Text = msgTextBox.Text
-        If sowndtypeTextBox.Text = "Voice".ToString() Then Me.recrdedCheckBox.CheckState = CheckState.Unchecked
+        If sowndtypeTextBox.Text = "Voice".ToString() Then
+            voicebox.Text = msgTextBox.Text
+            Me.recrdedCheckBox.CheckState = CheckState.Unchecked
+        End If
         Me.sttusTimer.Enabled = True
         Me.sttusTimer.Start()
     End Sub
