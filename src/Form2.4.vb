@@ -203,8 +203,9 @@ Err3:
         If Me.msgsListBox.Items.Count = 0 Then
         Else
             ' Taken once before the loop for the one-time comparison; CurrTime is read again for
-            ' each entry.
+            ' each entry. dtTimeTextBox holds the xt of the last tick that found an entry's second.
             Dim xt As String = DateTime.Now.ToString
+            If xt.ToString() = dtTimeTextBox.Text.ToString() Then Exit Sub
             For Each listitem As Object In Me.msgsListBox.Items           'Begin loop
                 Dim list As String = CStr(listitem)
                 ' The first "M" from position 14 on ends the timestamp at its AM or PM marker, so
@@ -221,7 +222,8 @@ Err3:
                 Dim tstmpext As String = Microsoft.VisualBasic.Right(tstmpvk, tstmpVAL)
                 Dim CurrTime As String = DateTime.Now.ToLongTimeString()
                 ' The match is to the second, so an entry fires only on a tick that falls within
-                ' its stored second.
+                ' its stored second. Ticks come every 700 ms, so two can fall within one second;
+                ' the later one has left the sub above, as that second is already handled.
                 If CurrTime.ToString() = tstmpext.ToString() Then
 
                     Dim NowDay As String = DateAndTime.Now.DayOfWeek.ToString()

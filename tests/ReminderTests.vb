@@ -48,6 +48,8 @@ Public Class ReminderTests
                      ("Saturday-Sunday", "", 0, today = DayOfWeek.Saturday Or today = DayOfWeek.Sunday)}
         ' The answered call takes seconds, so it is heard out for a daily, a weekly and one range entry.
         Dim heard As String() = {"Call Phone Daily", "Call Phone Weekly", cases.Skip(5).First(Function(c) c.Item4).Item1}
+        ' Several ticks fall within each due second, and only the first may fire.
+        main.sndTimer.Interval = 100
         For Each reminder In cases
             Dim message As String = "reminder " & Array.IndexOf(cases, reminder)
             main.voicebox.Text = "the Voice Message box"
@@ -55,8 +57,9 @@ Public Class ReminderTests
             Dim due As Date = NextSecond()
             main.msgsListBox.Items.Add(due.AddDays(reminder.Item3).ToString() & " " & reminder.Item1 & " " & reminder.Item2 & message & " Voice B0")
             WaitFor(Function() Now >= due.AddSeconds(1))
-            Dim placed As Boolean = Said().Count(Function(l) l = "[Skype stand-in] call placed to Alice Kay") > calls
-            Assert.True(placed = reminder.Item4, reminder.ToString())
+            Dim placed As Boolean = reminder.Item4
+            Assert.True(Said().Count(Function(l) l = "[Skype stand-in] call placed to Alice Kay") - calls = If(placed, 1, 0), reminder.ToString())
+            Assert.DoesNotContain("Their appears to already be an active call.", Boxes.Shown)
             If placed Then Assert.Equal(message, main.voicebox.Text)
             If placed AndAlso heard.Contains(reminder.Item1) Then Assert.True(WaitFor(Function() Ran("espeak-ng").Contains("espeak-ng -v gmw/en " & message), 20), message)
             FinishCalls(main)
