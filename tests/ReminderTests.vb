@@ -57,11 +57,10 @@ Public Class ReminderTests
             Dim due As Date = NextSecond()
             main.msgsListBox.Items.Add(due.AddDays(reminder.Item3).ToString() & " " & reminder.Item1 & " " & reminder.Item2 & message & " Voice B0")
             WaitFor(Function() Now >= due.AddSeconds(1))
-            Dim placed As Boolean = reminder.Item4
-            Assert.True(Said().Count(Function(l) l = "[Skype stand-in] call placed to Alice Kay") - calls = If(placed, 1, 0), reminder.ToString())
+            Assert.True(Said().Count(Function(l) l = "[Skype stand-in] call placed to Alice Kay") - calls = If(reminder.Item4, 1, 0), reminder.ToString())
             Assert.DoesNotContain("Their appears to already be an active call.", Boxes.Shown)
-            If placed Then Assert.Equal(message, main.voicebox.Text)
-            If placed AndAlso heard.Contains(reminder.Item1) Then Assert.True(WaitFor(Function() Ran("espeak-ng").Contains("espeak-ng -v gmw/en " & message), 20), message)
+            If reminder.Item4 Then Assert.Equal(message, main.voicebox.Text)
+            If reminder.Item4 AndAlso heard.Contains(reminder.Item1) Then Assert.True(WaitFor(Function() Ran("espeak-ng").Contains("espeak-ng -v gmw/en " & message), 20), message)
             FinishCalls(main)
             main.msgsListBox.Items.Clear()
         Next
