@@ -37,11 +37,11 @@ Partial Public Class Form2
 
     Public Sub lodecntcts()
         Dim i As Integer = 0
-        Dim j As String
+        Dim j As User
         For Each j In Skype.Friends
 
-            ' The count shown is one more than the non-empty entries: three friends display 4.
-            If j.ToString <> "" Then
+            ' The count shown is one more than the non-empty handles: three friends display 4.
+            If j.Handle.ToString <> "" Then
                 i = i + 1
             End If
         Next
@@ -203,9 +203,11 @@ NextCheck:
     Private Sub CaulButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CaulButton.Click
 
 
-        ' A new call is refused when exactly one call is active.
+        ' A new call is refused when exactly one call is active, or when no handle is selected.
         If Skype.ActiveCalls.Count = 1 Then
             MsgBox("Their appears to already be an active call.", MsgBoxStyle.Information)
+        ElseIf cntctnmbrListBox.SelectedIndex = -1 Then
+            MsgBox("You must select a contact first.", vbInformation)
         Else
             ' The over-limit counter is reset and its timer started before dialing begins.
             OvrtxtTime.Text = ("0").ToString
@@ -214,12 +216,10 @@ NextCheck:
 
 
             Dim shorting As String
-            ' A handle must be selected. With no selection, SelectedItem is Nothing and ToString
-            ' throws.
             shorting = cntctnmbrListBox.SelectedItem.ToString
-            ' Entries without a leading "+" are called by PlaceCall from the entry at the same
-            ' index in the name list. Numbers are dialed from UsrBox, which must already hold the
-            ' number.
+            ' Entries without a leading "+" are Skype names, called by PlaceCall; UsrBox shows the
+            ' entry at the same index in the name list. Numbers are dialed from UsrBox, which must
+            ' already hold the number.
             If Microsoft.VisualBasic.Left(shorting, 1) <> "+".ToString Then
                 UsrBox.Text = cntcListBox.SelectedItem.ToString
                 GoTo NextCheck
@@ -234,6 +234,7 @@ NextCheck:
             ' digits.
             If wordlen <> 12 Then
                 MsgBox("Phone number should start with plus followed by 11 digits" & vbNewLine & "Example:+1(123)123-4567", MsgBoxStyle.Critical)
+                ovrlimitTimer.Enabled = False
                 Exit Sub
             End If
             ' Each key is pressed and released through the dial pad, 300 ms apart.
@@ -345,7 +346,7 @@ NextCheck:
             Skype.Client.OpenContactsTab()
 
 
-            Skype.PlaceCall(UsrBox.Text.ToString, "", "", "")
+            Skype.PlaceCall(shorting, "", "", "")
             Skype.Attach(5, True)
 
         End If

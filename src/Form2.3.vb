@@ -38,9 +38,10 @@ Partial Public Class Form2
 
                 If exitresponse = MsgBoxResult.Yes Then
 
-                    ' End stops the process at once, so an empty list leaves the previous Contact
-                    ' Calls.txt as it was instead of truncating it.
+                    ' With no reminders left the previous Contact Calls.txt is deleted, so none come
+                    ' back at the next start; End stops the process at once.
                     If msgsListBox.Items.Count = 0 Then
+                        File.Delete("C:\Program Files\Skype Call Reminder\Contact Calls.txt")
                         End
                     End If
 
@@ -134,10 +135,9 @@ Partial Public Class Form2
 
         lodecontacts()
 
+        ' With no installed voice for the current culture the list stays empty.
         Dim VoiceList As ReadOnlyCollection(Of InstalledVoice) = p_objSynth.GetInstalledVoices(CultureInfo.CurrentCulture)
-        ' Needs at least one installed voice for the current culture; with none, VoiceList(0)
-        ' throws ArgumentOutOfRangeException.
-        Dim voice As VoiceInfo = VoiceList(0).VoiceInfo
+        Dim voice As VoiceInfo = Nothing
         Dim installed_voice As InstalledVoice
         Dim cls_index As Integer = 0
         For Each installed_voice In VoiceList
@@ -145,7 +145,7 @@ Partial Public Class Form2
             Me.VoisisComboBox.Items.Add(voice.Name.ToString)
         Next
 
-        If VoisisComboBox.SelectedIndex = -1 Then
+        If VoisisComboBox.SelectedIndex = -1 And VoiceList.Count > 0 Then
             ' Selecting the first voice gives PlyvoiceButton a name to pass to SelectVoice.
             VoisisComboBox.SelectedIndex = 0
         End If
@@ -368,9 +368,13 @@ exit1:
                 UsrBox.Text = cntcListBox.SelectedItem.ToString
                 Skype.Client.OpenContactsTab()
                 Thread.Sleep(500)
-                ' PlaceCall gets the cntcListBox entry at the same index as the selected handle.
-                Skype.PlaceCall(cntcListBox.SelectedItem.ToString, "", "", "")
+                ' PlaceCall gets the selected handle; UsrBox shows the name at the same index.
+                Skype.PlaceCall(checkdigit, "", "", "")
             Else
+                If Len(UsrBox.Text) <> 12 Then
+                    MsgBox("Phone number should start with plus followed by 11 digits" & vbNewLine & "Example:+1(123)123-4567", MsgBoxStyle.Critical)
+                    Exit Sub
+                End If
                 'alios open dial "token" of skype-dialpad tab
                 Skype.Client.OpenDialpadTab()
 
@@ -384,8 +388,7 @@ exit1:
                 'string manipulation--------------
                 str = UsrBox.Text
                 ' The digits come from UsrBox, not from checkdigit, so UsrBox must hold the
-                ' selected number; it must be at least 10 characters long, or a later
-                ' Strings.Right gets a negative length and throws ArgumentException.
+                ' selected number, 12 characters long as checked above.
                 lgthusrbox = Len(UsrBox.Text)
 
                 '2) diaireitai o arithmos me to string kai diaireitai st'arithmisi (Left(checkdigit, 1)) ftanei eos mexri to deksi noumero p apomenei
@@ -483,8 +486,7 @@ exit1:
 
                 str2 = Strings.Right(str, 1)
 
-                ' Ten digit steps plus str2 always press exactly eleven keys after "+", whatever
-                ' the length of UsrBox.
+                ' Ten digit steps plus str2 press the eleven digits after "+".
                 Skype.Client.ButtonPressed(str2)
                 Skype.Client.ButtonReleased(str2)
                 Thread.Sleep(300)
@@ -626,8 +628,12 @@ err1:
                 UsrBox.Text = cntcListBox.SelectedItem.ToString
                 Skype.Client.OpenContactsTab()
                 Thread.Sleep(500)
-                Skype.PlaceCall(cntcListBox.SelectedItem.ToString, "", "", "")
+                Skype.PlaceCall(checkdigit, "", "", "")
             Else
+                If Len(UsrBox.Text) <> 12 Then
+                    MsgBox("Phone number should start with plus followed by 11 digits" & vbNewLine & "Example:+1(123)123-4567", MsgBoxStyle.Critical)
+                    Exit Sub
+                End If
                 'alios open dial "token" of skype-dialpad tab
                 Skype.Client.OpenDialpadTab()
 

@@ -132,8 +132,8 @@ Err2:
             Me.msgsListBox.Items.Add(Me.DateTimePicker1.Value.ToString() & " " & Me.RmdrTypComboBox.Text.ToString() & " " & fleTextBox.Text.ToString() & " Media " & cntcindx.ToString)
         End If
         Exit Sub
-' DyOfweekTextBox holds the weekday of the picked date, set in DateTimePicker1_ValueChanged.
-lbl:    Dim dyOfwk As String = DyOfweekTextBox.Text.ToString()
+' The weekday of the picked date, as DateTimePicker1_ValueChanged shows it in DyOfweekTextBox.
+lbl:    Dim dyOfwk As String = DateTimePicker1.Value.DayOfWeek.ToString()
         If Me.recrdedCheckBox.CheckState = CheckState.Unchecked Then
             Me.msgsListBox.Items.Add(Me.DateTimePicker1.Value.ToString() & " " & Me.RmdrTypComboBox.Text.ToString() & " " & dyOfwk.ToString() & " " & voicebox.Text.ToString() & " Voice " & cntcindx.ToString)
         End If
@@ -246,26 +246,25 @@ Err3:
                     Dim indxofy As Integer = tstmpvkcut + 1 + ylcut
                     If DWYpart = "Call Phone Weekly".ToString() Then indxofy = InStr(indxofy + 2, listitem, "y")
                     ' trimmd is the text after indxofy and its space.
-                    ' Dropping 9 characters removes a suffix like " Voice A3": a space, the
-                    ' five-letter kind, a space, the list letter and one index digit.
+                    ' Ending 7 characters before its last space leaves out a suffix like
+                    ' " Voice A12": a space, the five-letter kind, a space, the letter and index.
                     Dim gtmsg2 As Integer = lgth - indxofy - 1
                     Dim trimmd As String = Microsoft.VisualBasic.Right(listitem, gtmsg2)
                     Dim trimmd2ln As Integer = Len(trimmd)
-                    Dim trimmd3ln As Integer = trimmd2ln - 9
+                    Dim trimmd3ln As Integer = InStrRev(trimmd, " ") - 7
                     Dim trimmd4 As String = Microsoft.VisualBasic.Left(trimmd, trimmd3ln)
 
-                    ' The index is read from the last character alone, so only list positions 0 to
-                    ' 9 come back as written.
-                    Dim NO As String = Microsoft.VisualBasic.Right(listitem, 1)
-                    Dim getlstly As String = Microsoft.VisualBasic.Right(listitem, 8)
+                    ' The index is all that follows the list letter after the last space.
+                    Dim NO As String = Microsoft.VisualBasic.Mid(listitem, InStrRev(listitem, " ") + 2)
+                    Dim getlstly As String = Microsoft.VisualBasic.Right(listitem, 7 + Len(NO))
                     ' The 5 characters before a suffix like " A3" are the kind, "Voice" or
                     ' "Media".
                     Dim getlastly2T As String = Microsoft.VisualBasic.Left(getlstly, 5)
 
                     Dim indextoa As Integer = CInt(NO)
                     'update listbox to view what user logged as contact name matching user instrution
-                    Dim abc As String = Microsoft.VisualBasic.Right(listitem, 2)
-                    ' The second-to-last character is the list letter from SetButton_Click: "A"
+                    Dim abc As String = Microsoft.VisualBasic.Right(listitem, 1 + Len(NO))
+                    ' The character before the index is the list letter from SetButton_Click: "A"
                     ' for cntcListBox, "B" for cntctnmbrListBox.
                     Dim abcab As String = Microsoft.VisualBasic.Left(abc, 1)
                     If abcab = "A".ToString() Then
@@ -278,13 +277,13 @@ Err3:
                         Me.UsrBox.Text = cntctnmbrListBox.SelectedItem.ToString
                     End If
 
-                    If abBox.Text = "A".ToString() Then
+                    If abcab = "A".ToString() Then
                         Dim gtalist As String = CStr(cntcListBox.Items.Item(indextoa))
                         Me.CntctTextbox.Text = gtalist.ToString
                         UsrBox.Text = gtalist        'update Usr box to dispay contact name
                     End If
 
-                    If abBox.Text = "B".ToString() Then
+                    If abcab = "B".ToString() Then
                         Dim gtblist As String = CStr(cntctnmbrListBox.Items.Item(indextoa))
                         Me.CntctTextbox.Text = gtblist.ToString
                         UsrBox.Text = gtblist        'update Usr box to dispay contact name
@@ -473,7 +472,7 @@ Err3:
             crrntdatTextBox.Text = DateTimePicker1.Value.Date
             MsgBox("Date time currently:" & vbCrLf & DateTimePicker1.Value.ToString())
         End If
-        ' SetButton_Click reads this weekday for weekly entries.
+        ' The weekday that SetButton_Click stores for weekly entries.
         DyOfweekTextBox.Text = DateTimePicker1.Value.Date.DayOfWeek.ToString()
     End Sub
 

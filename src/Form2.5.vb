@@ -215,7 +215,12 @@ err1:
         Select Case answer
             Case MsgBoxResult.No
             Case MsgBoxResult.Yes
-                If msgsListBox.Items.Count = 0 Then GoTo notcontinue
+                If msgsListBox.Items.Count = 0 Then
+                    ' With no reminders left the previous file goes, so none come back at the
+                    ' next start.
+                    File.Delete("C:\Program Files\Skype Call Reminder\Contact Calls.txt")
+                    GoTo notcontinue
+                End If
                 Dim Filenumber As Integer = FreeFile()
                 FileOpen(Filenumber, "C:\Program Files\Skype Call Reminder\Contact Calls.txt", OpenMode.Output)
                 For Each Item As Object In msgsListBox.Items

@@ -47,17 +47,16 @@ err:
 
     Private Sub MsgFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim voices = p_objSynth.GetInstalledVoices(CultureInfo.CurrentCulture)
-        ' voices(0) needs at least one installed voice for the current culture. With none, Load
-        ' throws before the list is filled.
-        Dim vi As VoiceInfo = voices(0).VoiceInfo : Dim i As Integer = 0
+        ' With no installed voice for the current culture the list stays empty.
+        Dim vi As VoiceInfo = Nothing : Dim i As Integer = 0
         ' List all the voices:
         For Each v In voices
             vi = v.VoiceInfo
             ToolStripComboBox1.Items.Add(vi.Name.ToString())
         Next
 
-        ' Preselects the first voice so Play always has a name to select.
-        If ToolStripComboBox1.SelectedIndex = -1 Then ToolStripComboBox1.SelectedIndex = 0
+        ' Preselects the first voice, if there is one, so Play has a name to select.
+        If ToolStripComboBox1.SelectedIndex = -1 And voices.Count > 0 Then ToolStripComboBox1.SelectedIndex = 0
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click

@@ -15,7 +15,7 @@ Public Class CallTests
         main.CaullMenuItem.PerformClick()
         main.CanButton.PerformClick()
         main.CaulContactMowseMenu.PerformClick()
-        Assert.Equal(3, Said().Count(Function(l) l = "[Skype stand-in] call placed to Alice Kay"))
+        Assert.Equal(3, Said().Count(Function(l) l = "[Skype stand-in] call placed to alice.k"))
         Assert.Equal(1, main.Skype.ActiveCalls.Count)
     End Sub
 
@@ -33,15 +33,18 @@ Public Class CallTests
     <Fact>
     Public Sub CallIsRefusedWithNothingPickedAWrongLengthOrAnActiveCall()
         Dim main As Form2 = WithContacts()
+        main.CaulButton.PerformClick()
         main.CaullMenuItem.PerformClick()
         Pick(main.cntctnmbrListBox, 2)
         main.CaulButton.PerformClick()
+        main.CaullMenuItem.PerformClick()
+        main.CaulContactMowseMenu.PerformClick()
         Assert.Equal(0, main.Skype.ActiveCalls.Count)
         Pick(main.cntctnmbrListBox, 0)
         main.CaulButton.PerformClick()
         main.CaulButton.PerformClick()
-        Assert.Equal({"You must select a contact first.",
-                      "Phone number should start with plus followed by 11 digits" & vbNewLine & "Example:+1(123)123-4567",
+        Dim wrongLength As String = "Phone number should start with plus followed by 11 digits" & vbNewLine & "Example:+1(123)123-4567"
+        Assert.Equal({"You must select a contact first.", "You must select a contact first.", wrongLength, wrongLength, wrongLength,
                       "Their appears to already be an active call."}, Boxes.Shown)
         Assert.Equal(1, main.Skype.ActiveCalls.Count)
     End Sub

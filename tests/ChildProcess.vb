@@ -27,6 +27,14 @@ Public Module ChildProcess
         main.ExitToolStripMenuItem.PerformClick()
     End Sub
 
+    ''' <summary>Deletes the first reminder, then closes the window, Yes.</summary>
+    Public Sub CloseYes(ByVal boxes As Answerer)
+        Dim main As Form2 = Shown()
+        main.msgsListBox.SelectedIndex = 0
+        main.DleteSlctdMouseMenu.PerformClick()
+        main.Close()
+    End Sub
+
     ''' <summary>Unregistered, the count reaches 900 (the message) and then 930.</summary>
     Public Sub UnregisteredAt930(ByVal boxes As Answerer)
         Dim main As Form2 = Shown()

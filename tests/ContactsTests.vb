@@ -41,6 +41,8 @@ Public Class ContactsTests
 
         Assert.Equal({"alice.k", "bob77"}, Items(main.cntctnmbrListBox))
         Assert.Equal({"Alice Kay", "Bob Seven"}, Items(main.cntcListBox))
+        main.lodecntcts()
+        Assert.Equal("3", Boxes.Shown.Last())
     End Sub
 
     <Fact>

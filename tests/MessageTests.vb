@@ -51,4 +51,20 @@ Public Class MessageTests
         message.Button1.PerformClick()
         Assert.Equal({"An error has occurred." & vbNewLine & "Try another voice or check text", "No voice selected"}, Boxes.Shown)
     End Sub
+
+    <Fact>
+    Public Sub WithNoVoiceForTheCultureBothVoiceListsStayEmpty()
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
+        Try
+            Dim main As Form2 = MainWindow()
+            main.MessageToolStripMenuItem.PerformClick()
+            Dim message As MsgFrm = Application.OpenForms.OfType(Of MsgFrm).Single()
+            Assert.Empty(main.VoisisComboBox.Items)
+            Assert.Empty(message.ToolStripComboBox1.Items)
+            message.Button1.PerformClick()
+            Assert.Equal({"No voice selected"}, Boxes.Shown)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        End Try
+    End Sub
 End Class

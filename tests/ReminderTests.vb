@@ -26,13 +26,15 @@ Public Class ReminderTests
         main.recrdedCheckBox.Checked = False
         main.voicebox.Text = "hello"
         main.SetButton.PerformClick()
+        main.RmdrTypComboBox.SelectedItem = "Call Phone Weekly"
+        main.SetButton.PerformClick()
         main.DateTimePicker1.Value = main.DateTimePicker1.Value.AddDays(1)
         Dim weekly As Date = main.DateTimePicker1.Value
-        main.RmdrTypComboBox.SelectedItem = "Call Phone Weekly"
         main.SetButton.PerformClick()
 
         Assert.Equal({at & " Call Phone Daily /tmp/greeting.wav Media B0",
                       at & " Call Phone Daily hello Voice B0",
+                      at & " Call Phone Weekly " & CDate(at).DayOfWeek.ToString() & " hello Voice B0",
                       weekly.ToString() & " Call Phone Weekly " & weekly.DayOfWeek.ToString() & " hello Voice B0"}, Items(main.msgsListBox))
     End Sub
 
@@ -53,14 +55,29 @@ Public Class ReminderTests
         For Each reminder In cases
             Dim message As String = "reminder " & Array.IndexOf(cases, reminder)
             main.voicebox.Text = "the Voice Message box"
-            Dim calls As Integer = Said().Count(Function(l) l = "[Skype stand-in] call placed to Alice Kay")
+            Dim calls As Integer = Said().Count(Function(l) l = "[Skype stand-in] call placed to alice.k")
             Dim due As Date = NextSecond()
             main.msgsListBox.Items.Add(due.AddDays(reminder.Item3).ToString() & " " & reminder.Item1 & " " & reminder.Item2 & message & " Voice B0")
             WaitFor(Function() Now >= due.AddSeconds(1))
-            Assert.True(Said().Count(Function(l) l = "[Skype stand-in] call placed to Alice Kay") - calls = If(reminder.Item4, 1, 0), reminder.ToString())
+            Assert.True(Said().Count(Function(l) l = "[Skype stand-in] call placed to alice.k") - calls = If(reminder.Item4, 1, 0), reminder.ToString())
             Assert.DoesNotContain("Their appears to already be an active call.", Boxes.Shown)
             If reminder.Item4 Then Assert.Equal(message, main.voicebox.Text)
             If reminder.Item4 AndAlso heard.Contains(reminder.Item1) Then Assert.True(WaitFor(Function() Ran("espeak-ng").Contains("espeak-ng -v gmw/en " & message), 20), message)
+            FinishCalls(main)
+            main.msgsListBox.Items.Clear()
+        Next
+
+        ' An index past 9, and a number stored from the handle list after a click in the name list.
+        For i As Integer = 3 To 11
+            main.cntctnmbrListBox.Items.Add("friend" & i)
+            main.cntcListBox.Items.Add("Friend " & i)
+        Next
+        Pick(main.cntcListBox, 0)
+        For Each entry As String In {"friend11 Voice B11", "+12025550123 Voice B1"}
+            Dim called As String = entry.Split(" "c)(0)
+            main.msgsListBox.Items.Add(NextSecond().ToString() & " Call Phone Daily " & entry)
+            Assert.True(WaitFor(Function() Said().Contains("[Skype stand-in] call placed to " & called)), entry)
+            Assert.Equal(called, main.voicebox.Text)
             FinishCalls(main)
             main.msgsListBox.Items.Clear()
         Next
