@@ -24,9 +24,9 @@ Public Class DialogTests
         Assert.Equal({"1/5/2026 1:02:04 AM Call Phone Daily two Voice B0"}, File.ReadAllLines(Folder & "Contact Calls.txt"))
         ' With the last reminder deleted, neither Exit nor closing the window leaves it in the file.
         For Each scenario As String In {"ExitYes", "CloseYes"}
+            File.WriteAllLines(Folder & "Contact Calls.txt", {"1/5/2026 1:02:04 AM Call Phone Daily two Voice B0"})
             Assert.Equal(0, RunChild(scenario))
             Assert.False(File.Exists(Folder & "Contact Calls.txt"), scenario)
-            File.WriteAllLines(Folder & "Contact Calls.txt", {"1/5/2026 1:02:04 AM Call Phone Daily two Voice B0"})
         Next
     End Sub
 
