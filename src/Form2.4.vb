@@ -250,7 +250,6 @@ Err3:
                     ' " Voice A12": a space, the five-letter kind, a space, the letter and index.
                     Dim gtmsg2 As Integer = lgth - indxofy - 1
                     Dim trimmd As String = Microsoft.VisualBasic.Right(listitem, gtmsg2)
-                    Dim trimmd2ln As Integer = Len(trimmd)
                     Dim trimmd3ln As Integer = InStrRev(trimmd, " ") - 7
                     Dim trimmd4 As String = Microsoft.VisualBasic.Left(trimmd, trimmd3ln)
 
