@@ -215,24 +215,21 @@ NextCheck:
             ovrlimitTimer.Start()
 
 
-            Dim shorting As String
-            shorting = cntctnmbrListBox.SelectedItem.ToString
+            Dim selectedHandle As String
+            selectedHandle = cntctnmbrListBox.SelectedItem.ToString
             ' Entries without a leading "+" are Skype names, called by PlaceCall; UsrBox shows the
             ' entry at the same index in the name list. Numbers are dialed from UsrBox, which must
             ' already hold the number.
-            If Microsoft.VisualBasic.Left(shorting, 1) <> "+".ToString Then
+            If Microsoft.VisualBasic.Left(selectedHandle, 1) <> "+".ToString Then
                 UsrBox.Text = cntcListBox.SelectedItem.ToString
                 GoTo NextCheck
             Else
 
             End If
 
-            Dim wordlen As Integer
-            wordlen = Len(UsrBox.Text.ToString)
-
             ' The key-by-key dialing below expects exactly 12 characters: "+" followed by 11
             ' digits.
-            If wordlen <> 12 Then
+            If Len(UsrBox.Text) <> 12 Then
                 MsgBox("Phone number should start with plus followed by 11 digits" & vbNewLine & "Example:+1(123)123-4567", MsgBoxStyle.Critical)
                 ovrlimitTimer.Enabled = False
                 Exit Sub
@@ -243,93 +240,93 @@ NextCheck:
             Skype.Client.ButtonReleased("+")
             Thread.Sleep(300)
 
-            Dim cword As String
+            Dim str As String
 
-            cword = UsrBox.Text
+            str = UsrBox.Text
 
 
-            Dim i As Integer = Len(UsrBox.Text)
+            Dim lgthusrbox As Integer = Len(UsrBox.Text)
 
             ' Every step below takes the first remaining character with Left and keeps the rest
-            ' with Right(cword, i - k). For "+11231234567", i is 12, and cword goes from 11
-            ' characters down to 2, so eleven digits are pressed in order.
-            cword = Microsoft.VisualBasic.Right(cword, i - 1)
+            ' with Right(str, lgthusrbox - k). For "+11231234567", lgthusrbox is 12, and str goes
+            ' from 11 characters down to 2, so eleven digits are pressed in order.
+            str = Microsoft.VisualBasic.Right(str, lgthusrbox - 1)
 
-            Dim jw As String
-            jw = Microsoft.VisualBasic.Left(cword, 1)
-            Skype.Client.ButtonPressed(jw)
-            Skype.Client.ButtonReleased(jw)
+            Dim myDigit1 As String
+            myDigit1 = Microsoft.VisualBasic.Left(str, 1)
+            Skype.Client.ButtonPressed(myDigit1)
+            Skype.Client.ButtonReleased(myDigit1)
             Thread.Sleep(300)
-            cword = Microsoft.VisualBasic.Right(cword, i - 2)
+            str = Microsoft.VisualBasic.Right(str, lgthusrbox - 2)
 
-            Dim lw As String
-            lw = Microsoft.VisualBasic.Left(cword, 1)
+            Dim myDigit2 As String
+            myDigit2 = Microsoft.VisualBasic.Left(str, 1)
 
-            Skype.Client.ButtonPressed(lw)
-            Skype.Client.ButtonReleased(lw)
+            Skype.Client.ButtonPressed(myDigit2)
+            Skype.Client.ButtonReleased(myDigit2)
             Thread.Sleep(300)
-            cword = Microsoft.VisualBasic.Right(cword, i - 3)
+            str = Microsoft.VisualBasic.Right(str, lgthusrbox - 3)
 
-            Dim qw As String
-            qw = Microsoft.VisualBasic.Left(cword, 1)
-            Skype.Client.ButtonPressed(qw)
-            Skype.Client.ButtonReleased(qw)
+            Dim myDigit3 As String
+            myDigit3 = Microsoft.VisualBasic.Left(str, 1)
+            Skype.Client.ButtonPressed(myDigit3)
+            Skype.Client.ButtonReleased(myDigit3)
             Thread.Sleep(300)
-            cword = Microsoft.VisualBasic.Right(cword, i - 4)
+            str = Microsoft.VisualBasic.Right(str, lgthusrbox - 4)
 
-            Dim ls As String
-            ls = Microsoft.VisualBasic.Left(cword, 1)
-            Skype.Client.ButtonPressed(ls)
-            Skype.Client.ButtonReleased(ls)
+            Dim myDigit4 As String
+            myDigit4 = Microsoft.VisualBasic.Left(str, 1)
+            Skype.Client.ButtonPressed(myDigit4)
+            Skype.Client.ButtonReleased(myDigit4)
             Thread.Sleep(300)
-            cword = Microsoft.VisualBasic.Right(cword, i - 5)
+            str = Microsoft.VisualBasic.Right(str, lgthusrbox - 5)
 
-            Dim lq As String
-            lq = Microsoft.VisualBasic.Left(cword, 1)
-            Skype.Client.ButtonPressed(lq)
-            Skype.Client.ButtonReleased(lq)
+            Dim myDigit5 As String
+            myDigit5 = Microsoft.VisualBasic.Left(str, 1)
+            Skype.Client.ButtonPressed(myDigit5)
+            Skype.Client.ButtonReleased(myDigit5)
             Thread.Sleep(300)
-            cword = Microsoft.VisualBasic.Right(cword, i - 6)
+            str = Microsoft.VisualBasic.Right(str, lgthusrbox - 6)
 
-            Dim lp As String
-            lp = Microsoft.VisualBasic.Left(cword, 1)
-            Skype.Client.ButtonPressed(lp)
-            Skype.Client.ButtonReleased(lp)
+            Dim myDigit6 As String
+            myDigit6 = Microsoft.VisualBasic.Left(str, 1)
+            Skype.Client.ButtonPressed(myDigit6)
+            Skype.Client.ButtonReleased(myDigit6)
             Thread.Sleep(300)
-            cword = Microsoft.VisualBasic.Right(cword, i - 7)
+            str = Microsoft.VisualBasic.Right(str, lgthusrbox - 7)
 
-            Dim lw1 As String
-            lw1 = Microsoft.VisualBasic.Left(cword, 1)
-            Skype.Client.ButtonPressed(lw1)
-            Skype.Client.ButtonReleased(lw1)
+            Dim myDigit7 As String
+            myDigit7 = Microsoft.VisualBasic.Left(str, 1)
+            Skype.Client.ButtonPressed(myDigit7)
+            Skype.Client.ButtonReleased(myDigit7)
             Thread.Sleep(300)
-            cword = Microsoft.VisualBasic.Right(cword, i - 8)
+            str = Microsoft.VisualBasic.Right(str, lgthusrbox - 8)
 
-            Dim ll As String
-            ll = Microsoft.VisualBasic.Left(cword, 1)
-            Skype.Client.ButtonPressed(ll)
-            Skype.Client.ButtonReleased(ll)
+            Dim myDigit8 As String
+            myDigit8 = Microsoft.VisualBasic.Left(str, 1)
+            Skype.Client.ButtonPressed(myDigit8)
+            Skype.Client.ButtonReleased(myDigit8)
             Thread.Sleep(300)
-            cword = Microsoft.VisualBasic.Right(cword, i - 9)
+            str = Microsoft.VisualBasic.Right(str, lgthusrbox - 9)
 
-            Dim lx As String
-            lx = Microsoft.VisualBasic.Left(cword, 1)
-            Skype.Client.ButtonPressed(lx)
-            Skype.Client.ButtonReleased(lx)
+            Dim myDigit9 As String
+            myDigit9 = Microsoft.VisualBasic.Left(str, 1)
+            Skype.Client.ButtonPressed(myDigit9)
+            Skype.Client.ButtonReleased(myDigit9)
             Thread.Sleep(300)
-            cword = Microsoft.VisualBasic.Right(cword, i - 10)
+            str = Microsoft.VisualBasic.Right(str, lgthusrbox - 10)
 
-            Dim la As String
-            la = Microsoft.VisualBasic.Left(cword, 1)
-            Skype.Client.ButtonPressed(la)
-            Skype.Client.ButtonReleased(la)
+            Dim myDigit10 As String
+            myDigit10 = Microsoft.VisualBasic.Left(str, 1)
+            Skype.Client.ButtonPressed(myDigit10)
+            Skype.Client.ButtonReleased(myDigit10)
             Thread.Sleep(300)
-            Dim l2 As String
-            ' After the tenth digit, cword holds exactly two characters, so Right(cword, 1) is the
+            Dim myDigit11 As String
+            ' After the tenth digit, str holds exactly two characters, so Right(str, 1) is the
             ' eleventh and last digit.
-            l2 = Microsoft.VisualBasic.Right(cword, 1)
-            Skype.Client.ButtonPressed(l2)
-            Skype.Client.ButtonReleased(l2)
+            myDigit11 = Microsoft.VisualBasic.Right(str, 1)
+            Skype.Client.ButtonPressed(myDigit11)
+            Skype.Client.ButtonReleased(myDigit11)
             Thread.Sleep(300)
             ' "YES" places the dialed call. The status timer starts counting 2 seconds later.
             Skype.Client.ButtonPressed("YES")
@@ -346,7 +343,7 @@ NextCheck:
             Skype.Client.OpenContactsTab()
 
 
-            Skype.PlaceCall(shorting, "", "", "")
+            Skype.PlaceCall(selectedHandle, "", "", "")
             Skype.Attach(5, True)
 
         End If

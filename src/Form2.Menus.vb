@@ -355,21 +355,21 @@ exit1:
         Else
 
             Dim str As String
-            Dim str2, myDigit1, myDigit2, myDigit3, myDigit4, myDigit5, myDigit6, myDigit7, myDigit8, myDigit9, myDigit10 As String
+            Dim myDigit1, myDigit2, myDigit3, myDigit4, myDigit5, myDigit6, myDigit7, myDigit8, myDigit9, myDigit10, myDigit11 As String
 
-            Dim checkdigit As String
+            Dim selectedHandle As String
             Dim lgthusrbox As Integer
 
 
-            checkdigit = cntctnmbrListBox.SelectedItem.ToString
+            selectedHandle = cntctnmbrListBox.SelectedItem.ToString
             ' Only the selected handle decides the path: a leading "+" means a phone number typed
             ' into the dial pad; anything else goes through PlaceCall.
-            If Strings.Left(checkdigit, 1) <> "+".ToString Then
+            If Strings.Left(selectedHandle, 1) <> "+".ToString Then
                 UsrBox.Text = cntcListBox.SelectedItem.ToString
                 Skype.Client.OpenContactsTab()
                 Thread.Sleep(500)
                 ' PlaceCall gets the selected handle; UsrBox shows the name at the same index.
-                Skype.PlaceCall(checkdigit, "", "", "")
+                Skype.PlaceCall(selectedHandle, "", "", "")
             Else
                 If Len(UsrBox.Text) <> 12 Then
                     MsgBox("Phone number should start with plus followed by 11 digits" & vbNewLine & "Example:+1(123)123-4567", MsgBoxStyle.Critical)
@@ -387,11 +387,11 @@ exit1:
 
                 'string manipulation--------------
                 str = UsrBox.Text
-                ' The digits come from UsrBox, not from checkdigit, so UsrBox must hold the
+                ' The digits come from UsrBox, not from selectedHandle, so UsrBox must hold the
                 ' selected number, 12 characters long as checked above.
                 lgthusrbox = Len(UsrBox.Text)
 
-                '2) diaireitai o arithmos me to string kai diaireitai st'arithmisi (Left(checkdigit, 1)) ftanei eos mexri to deksi noumero p apomenei
+                '2) diaireitai o arithmos me to string kai diaireitai st'arithmisi (Left(selectedHandle, 1)) ftanei eos mexri to deksi noumero p apomenei
                 '= Right(UsrBox.Text, lgthusrbox - 1)) kai h epomenh entolh afairei to str.right(UsrBox.Text, lgthusrbox - 1
                 str = Strings.Right(str, lgthusrbox - 1)
 
@@ -412,7 +412,7 @@ exit1:
 
                 ' Each step keeps the last lgthusrbox - k characters and presses the first of
                 ' them; for "+30210123456" (12 characters) the ten steps press 3,0,2,1,0,1,2,3,4,5
-                ' and str2 then presses 6.
+                ' and myDigit11 then presses 6.
                 myDigit2 = Strings.Left(str, 1)
 
                 Skype.Client.ButtonPressed(myDigit2)
@@ -484,11 +484,11 @@ exit1:
                 'anti gia auto, xrisimopoioump k ena allo noumero pou den einai to zitoymeno
 
 
-                str2 = Strings.Right(str, 1)
+                myDigit11 = Strings.Right(str, 1)
 
-                ' Ten digit steps plus str2 press the eleven digits after "+".
-                Skype.Client.ButtonPressed(str2)
-                Skype.Client.ButtonReleased(str2)
+                ' Ten digit steps plus myDigit11 press the eleven digits after "+".
+                Skype.Client.ButtonPressed(myDigit11)
+                Skype.Client.ButtonReleased(myDigit11)
                 Thread.Sleep(300)
 
                 ' "YES" is the dial pad's call key; it sends the typed number.
@@ -617,18 +617,18 @@ err1:
         Else
 
             Dim str As String
-            Dim str2, myDigit1, myDigit2, myDigit3, myDigit4, myDigit5, myDigit6, myDigit7, myDigit8, myDigit9, myDigit10 As String
+            Dim myDigit1, myDigit2, myDigit3, myDigit4, myDigit5, myDigit6, myDigit7, myDigit8, myDigit9, myDigit10, myDigit11 As String
 
-            Dim checkdigit As String
+            Dim selectedHandle As String
             Dim lgthusrbox As Integer
 
 
-            checkdigit = cntctnmbrListBox.SelectedItem.ToString
-            If Strings.Left(checkdigit, 1) <> "+".ToString Then
+            selectedHandle = cntctnmbrListBox.SelectedItem.ToString
+            If Strings.Left(selectedHandle, 1) <> "+".ToString Then
                 UsrBox.Text = cntcListBox.SelectedItem.ToString
                 Skype.Client.OpenContactsTab()
                 Thread.Sleep(500)
-                Skype.PlaceCall(checkdigit, "", "", "")
+                Skype.PlaceCall(selectedHandle, "", "", "")
             Else
                 If Len(UsrBox.Text) <> 12 Then
                     MsgBox("Phone number should start with plus followed by 11 digits" & vbNewLine & "Example:+1(123)123-4567", MsgBoxStyle.Critical)
@@ -648,7 +648,7 @@ err1:
                 str = UsrBox.Text
                 lgthusrbox = Len(UsrBox.Text)
 
-                '2) diaireitai o arithmos me to string kai diaireitai st'arithmisi (Left(checkdigit, 1)) ftanei eos mexri to deksi noumero p apomenei
+                '2) diaireitai o arithmos me to string kai diaireitai st'arithmisi (Left(selectedHandle, 1)) ftanei eos mexri to deksi noumero p apomenei
                 '= Right(UsrBox.Text, lgthusrbox - 1)) kai h epomenh entolh afairei to str.right(UsrBox.Text, lgthusrbox - 1
                 str = Strings.Right(str, lgthusrbox - 1)
 
@@ -736,10 +736,10 @@ err1:
                 'anti gia auto, xrisimopoioump k ena allo noumero pou den einai to zitoymeno
 
 
-                str2 = Strings.Right(str, 1)
+                myDigit11 = Strings.Right(str, 1)
 
-                Skype.Client.ButtonPressed(str2)
-                Skype.Client.ButtonReleased(str2)
+                Skype.Client.ButtonPressed(myDigit11)
+                Skype.Client.ButtonReleased(myDigit11)
                 Thread.Sleep(300)
 
                 Skype.Client.ButtonPressed("YES")
