@@ -6,10 +6,10 @@ Public Class EdtNtry
     ''' </summary>
     Private Sub svButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles svButton.Click
         Dim ndx As Integer = CInt(ndxBox.Text)
-        If Form2.abBox.Text = "A".ToString() Then
+        If Form2.abBox.Text = "A" Then
             Form2.cntcListBox.Items(ndx) = thenewntryTextBox.Text
         End If
-        If Form2.abBox.Text = "B".ToString() Then
+        If Form2.abBox.Text = "B" Then
             Form2.cntctnmbrListBox.Items(ndx) = thenewntryTextBox.Text
         End If
         Me.Close()

@@ -15,7 +15,7 @@ Partial Public Class Form2
     Public Sub Clikadcontacts()
         Dim myProcess() As Process = Process.GetProcesses
         For Each proc As Process In myProcess
-            If proc.ProcessName.ToString = "Skype".ToString Then
+            If proc.ProcessName = "Skype" Then
                 adcntctsButton.PerformClick()
                 Exit Sub
 
@@ -79,7 +79,7 @@ Partial Public Class Form2
 
             ' The loop returns as soon as it meets a "wmplayer" that has already exited, so later
             ' matches in this pass are not killed.
-            If proc.ProcessName.ToString = "wmplayer".ToString Then
+            If proc.ProcessName = "wmplayer" Then
                 If proc.HasExited = True Then
                     Exit Sub
                 Else
@@ -90,20 +90,20 @@ Partial Public Class Form2
         Next
         Dim mediaprocess2() As Process = Process.GetProcesses
         For Each proc As Process In mediaprocess2
-            If proc.ProcessName.ToString = "Windows Media Player".ToString Then
+            If proc.ProcessName = "Windows Media Player" Then
                 proc.Kill()
             End If
         Next
         Dim mediaprocess3() As Process = Process.GetProcesses
         For Each proc As Process In mediaprocess3
-            If proc.ProcessName.ToString = "Windows Media Player".ToString Then
+            If proc.ProcessName = "Windows Media Player" Then
                 proc.Kill()
             End If
         Next
 NextCheck:
         Dim mediaprocess4() As Process = Process.GetProcesses
         For Each proc As Process In mediaprocess4
-            If proc.ProcessName.ToString = "wmplayer".ToString Then
+            If proc.ProcessName = "wmplayer" Then
                 If proc.HasExited = True Then
                     Exit Sub
                 Else
@@ -115,7 +115,7 @@ NextCheck:
         ' loop repeats while any "wmplayer" is still listed.
         Dim mediaprocess5() As Process = Process.GetProcesses
         For Each proc As Process In mediaprocess5
-            If proc.ProcessName.ToString = "wmplayer".ToString Then
+            If proc.ProcessName = "wmplayer" Then
                 GoTo NextCheck
             End If
         Next
@@ -150,10 +150,10 @@ NextCheck:
                                 If Skype.ActiveCalls.Count = 0 Then
                                     kllwmv()
                                     sttusTimer.Enabled = False
-                                    StatxtTime.Text = "0".ToString
+                                    StatxtTime.Text = "0"
                                     ovrlimitTimer.Enabled = False
                                     ovrlimitTimer.Stop()
-                                    OvrtxtTime.Text = "0".ToString
+                                    OvrtxtTime.Text = "0"
                                 Else
                                 End If
                                 ' This blocks the calling thread for 5 seconds before the status
@@ -210,7 +210,7 @@ NextCheck:
             MsgBox("You must select a contact first.", vbInformation)
         Else
             ' The over-limit counter is reset and its timer started before dialing begins.
-            OvrtxtTime.Text = ("0").ToString
+            OvrtxtTime.Text = "0"
             ovrlimitTimer.Enabled = True
             ovrlimitTimer.Start()
 
@@ -220,7 +220,7 @@ NextCheck:
             ' Entries without a leading "+" are Skype names, called by PlaceCall; UsrBox shows the
             ' entry at the same index in the name list. Numbers are dialed from UsrBox, which must
             ' already hold the number.
-            If Microsoft.VisualBasic.Left(selectedHandle, 1) <> "+".ToString Then
+            If Microsoft.VisualBasic.Left(selectedHandle, 1) <> "+" Then
                 UsrBox.Text = cntcListBox.SelectedItem.ToString
                 GoTo NextCheck
             Else
@@ -363,7 +363,7 @@ NextCheck:
 
         End If
 
-        Dim f As String = Trim(UsrBox.Text.ToString)
+        Dim f As String = Trim(UsrBox.Text)
         If Skype.User(f).OnlineStatus = TOnlineStatus.olsAway Then
             MsgBox(f & "  status is away")
 

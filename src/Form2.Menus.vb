@@ -306,14 +306,14 @@ exit1:
     Private Sub cntctnmbrListBox_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cntctnmbrListBox.MouseDown
         ' abBox records which list was clicked, so only that list's SelectedIndexChanged writes
         ' UsrBox; the mirrored change in the other list leaves it alone.
-        abBox.Text = "B".ToString()
+        abBox.Text = "B"
     End Sub
 
     Private Sub cntctnmbrListBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cntctnmbrListBox.SelectedIndexChanged
         ' The lists are kept index-aligned; if cntcListBox has fewer items than this index, the
         ' assignment throws ArgumentOutOfRangeException.
         cntcListBox.SelectedIndex = cntctnmbrListBox.SelectedIndex
-        If abBox.Text = "B".ToString Then
+        If abBox.Text = "B" Then
             ' "B" marks a click in the handle list, so UsrBox gets the handle.
             UsrBox.Text = cntctnmbrListBox.SelectedItem
         End If
@@ -322,12 +322,12 @@ exit1:
     '-----------------------------------------------------------------------------
 
     Private Sub cntcListBox_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cntcListBox.MouseDown
-        abBox.Text = "A".ToString()
+        abBox.Text = "A"
     End Sub
 
     Private Sub cntcListBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cntcListBox.SelectedIndexChanged
         cntctnmbrListBox.SelectedIndex = cntcListBox.SelectedIndex
-        If abBox.Text = "A".ToString Then
+        If abBox.Text = "A" Then
             ' "A" marks a click in the name list, so UsrBox gets the full name.
             UsrBox.Text = cntcListBox.SelectedItem
         End If
@@ -364,7 +364,7 @@ exit1:
             selectedHandle = cntctnmbrListBox.SelectedItem.ToString
             ' Only the selected handle decides the path: a leading "+" means a phone number typed
             ' into the dial pad; anything else goes through PlaceCall.
-            If Strings.Left(selectedHandle, 1) <> "+".ToString Then
+            If Strings.Left(selectedHandle, 1) <> "+" Then
                 UsrBox.Text = cntcListBox.SelectedItem.ToString
                 Skype.Client.OpenContactsTab()
                 Thread.Sleep(500)
@@ -624,7 +624,7 @@ err1:
 
 
             selectedHandle = cntctnmbrListBox.SelectedItem.ToString
-            If Strings.Left(selectedHandle, 1) <> "+".ToString Then
+            If Strings.Left(selectedHandle, 1) <> "+" Then
                 UsrBox.Text = cntcListBox.SelectedItem.ToString
                 Skype.Client.OpenContactsTab()
                 Thread.Sleep(500)

@@ -167,28 +167,28 @@ err1:
     End Sub
 
     Private Sub UsrBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles UsrBox.TextChanged
-        Dim TrimmedNumber As String = Trim(UsrBox.Text.ToString())
-        Select Case Strings.Left(TrimmedNumber, 1).ToString
-            Case "+".ToString
-                Select Case TrimmedNumber.Contains("-").ToString
+        Dim TrimmedNumber As String = Trim(UsrBox.Text)
+        Select Case Strings.Left(TrimmedNumber, 1)
+            Case "+"
+                Select Case TrimmedNumber.Contains("-")
                     Case True
                         MsgBox("Hyphens not allowed!", MsgBoxStyle.Exclamation)
                         UsrBox.Text = ""
                         Exit Sub
                 End Select
         End Select
-        Select Case Strings.Left(TrimmedNumber, 1).ToString
-            Case "+".ToString
-                Select Case TrimmedNumber.Contains("(").ToString
+        Select Case Strings.Left(TrimmedNumber, 1)
+            Case "+"
+                Select Case TrimmedNumber.Contains("(")
                     Case True
                         MsgBox("Parentheses not allowed!", MsgBoxStyle.Exclamation)
                         UsrBox.Text = ""
                         Exit Sub
                 End Select
         End Select
-        Select Case Strings.Left(TrimmedNumber, 1).ToString
-            Case "+".ToString
-                Select Case TrimmedNumber.Contains(")").ToString
+        Select Case Strings.Left(TrimmedNumber, 1)
+            Case "+"
+                Select Case TrimmedNumber.Contains(")")
                     Case True
                         MsgBox("Parentheses not allowed!", MsgBoxStyle.Exclamation)
                         UsrBox.Text = ""

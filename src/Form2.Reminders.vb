@@ -68,18 +68,18 @@ Err2:
 
     Private Sub EdtLstMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EdtLstMenu.Click
         ' "0" in abBox means no entry is chosen; "A" and "B" name the list being edited.
-        If abBox.Text = "0".ToString() Then
+        If abBox.Text = "0" Then
             MsgBox("You must select a entry to edit first!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Nothing)
             Exit Sub
         End If
         ' The form is shown before its fields are filled; ndxBox carries the selected index.
         Dim editntry As New EdtNtry
         editntry.Show()
-        If abBox.Text = "A".ToString() Then
+        If abBox.Text = "A" Then
             editntry.theoldntryTextBox.Text = CStr(cntcListBox.Items.Item(cntcListBox.SelectedIndex))
             editntry.ndxBox.Text = cntcListBox.SelectedIndex.ToString()
         End If
-        If abBox.Text = "B".ToString() Then
+        If abBox.Text = "B" Then
             editntry.theoldntryTextBox.Text = CStr(cntctnmbrListBox.Items.Item(cntctnmbrListBox.SelectedIndex))
             editntry.ndxBox.Text = cntctnmbrListBox.SelectedIndex.ToString()
         End If
@@ -114,31 +114,31 @@ Err2:
 
         ' cntcindx is set only when abBox holds "A" or "B". The letter and index end every entry
         ' and are read back from the last two characters in sndTimer_Tick.
-        If Me.abBox.Text = "A".ToString() Then
-            cntcindx = "A".ToString() & Me.cntcListBox.SelectedIndex
+        If Me.abBox.Text = "A" Then
+            cntcindx = "A" & Me.cntcListBox.SelectedIndex
         End If
-        If Me.abBox.Text = "B".ToString() Then
-            cntcindx = "B".ToString() & Me.cntctnmbrListBox.SelectedIndex
+        If Me.abBox.Text = "B" Then
+            cntcindx = "B" & Me.cntctnmbrListBox.SelectedIndex
         End If
         ' Weekly entries take an extra day-of-week field, so they are built at lbl.
-        If Me.RmdrTypComboBox.Text = "Call Phone Weekly".ToString() Then GoTo lbl
+        If Me.RmdrTypComboBox.Text = "Call Phone Weekly" Then GoTo lbl
         If Me.recrdedCheckBox.CheckState = CheckState.Unchecked Then
             ' Entry layout is timestamp, mode, message or file path, then " Voice " or " Media "
             ' and the list letter with index. sndTimer_Tick cuts fields by these positions, so any
             ' change here must match the parsing there.
-            Me.msgsListBox.Items.Add(Me.DateTimePicker1.Value.ToString() & " " & Me.RmdrTypComboBox.Text.ToString() & " " & voicebox.Text.ToString() & " Voice " & cntcindx.ToString)
+            Me.msgsListBox.Items.Add(Me.DateTimePicker1.Value.ToString() & " " & Me.RmdrTypComboBox.Text & " " & voicebox.Text & " Voice " & cntcindx.ToString)
         End If
         If Me.recrdedCheckBox.CheckState = CheckState.Checked Then
-            Me.msgsListBox.Items.Add(Me.DateTimePicker1.Value.ToString() & " " & Me.RmdrTypComboBox.Text.ToString() & " " & fleTextBox.Text.ToString() & " Media " & cntcindx.ToString)
+            Me.msgsListBox.Items.Add(Me.DateTimePicker1.Value.ToString() & " " & Me.RmdrTypComboBox.Text & " " & fleTextBox.Text & " Media " & cntcindx.ToString)
         End If
         Exit Sub
 ' The weekday of the picked date, as DateTimePicker1_ValueChanged shows it in DyOfweekTextBox.
 lbl:    Dim dyOfwk As String = DateTimePicker1.Value.DayOfWeek.ToString()
         If Me.recrdedCheckBox.CheckState = CheckState.Unchecked Then
-            Me.msgsListBox.Items.Add(Me.DateTimePicker1.Value.ToString() & " " & Me.RmdrTypComboBox.Text.ToString() & " " & dyOfwk.ToString() & " " & voicebox.Text.ToString() & " Voice " & cntcindx.ToString)
+            Me.msgsListBox.Items.Add(Me.DateTimePicker1.Value.ToString() & " " & Me.RmdrTypComboBox.Text & " " & dyOfwk & " " & voicebox.Text & " Voice " & cntcindx.ToString)
         End If
         If Me.recrdedCheckBox.CheckState = CheckState.Checked Then
-            Me.msgsListBox.Items.Add(Me.DateTimePicker1.Value.ToString() & " " & Me.RmdrTypComboBox.Text.ToString() & " " & dyOfwk.ToString() & " " & fleTextBox.Text.ToString() & " Media " & cntcindx.ToString)
+            Me.msgsListBox.Items.Add(Me.DateTimePicker1.Value.ToString() & " " & Me.RmdrTypComboBox.Text & " " & dyOfwk & " " & fleTextBox.Text & " Media " & cntcindx.ToString)
         End If
     End Sub
 
@@ -147,18 +147,18 @@ lbl:    Dim dyOfwk As String = DateTimePicker1.Value.DayOfWeek.ToString()
         iopndialog.Title = "Sound File for playback"
         If iopndialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim strfilname As String = iopndialog.FileName
-            Me.fleTextBox.Text = strfilname.ToString()
+            Me.fleTextBox.Text = strfilname
             Me.recrdedCheckBox.CheckState = CheckState.Checked
         End If
     End Sub
 
     Private Sub PlyfileButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlyfileButton.Click
         On Error GoTo Err3
-        If File.Exists(fleTextBox.Text.ToString()) Then
+        If File.Exists(fleTextBox.Text) Then
             Dim list As String = "C:\Program Files\Windows Media Player\wmplayer.exe"
             ' Quotes keep a path with spaces as one argument. Errors from starting the player are
             ' cleared silently.
-            Dim text As String = """" & fleTextBox.Text.ToString() & """"
+            Dim text As String = """" & fleTextBox.Text & """"
             Dim args As String = text
             System.Diagnostics.Process.Start(list, args & " /normal")
         End If
@@ -205,7 +205,7 @@ Err3:
             ' Taken once before the loop for the one-time comparison; CurrTime is read again for
             ' each entry. dtTimeTextBox holds the xt of the last tick that found an entry's second.
             Dim xt As String = DateTime.Now.ToString
-            If xt.ToString() = dtTimeTextBox.Text.ToString() Then Exit Sub
+            If xt = dtTimeTextBox.Text Then Exit Sub
             For Each listitem As Object In Me.msgsListBox.Items           'Begin loop
                 Dim list As String = CStr(listitem)
                 ' The first "M" from position 14 on ends the timestamp at its AM or PM marker, so
@@ -213,7 +213,7 @@ Err3:
                 ' DateTime.ToString().
                 Dim tstmpvkcut As Integer = InStr(14, list, "M")
                 Dim tstmpvk As String = Microsoft.VisualBasic.Left(list, tstmpvkcut)
-                Dim tstmpvklen As Integer = Len(tstmpvk.ToString())
+                Dim tstmpvklen As Integer = Len(tstmpvk)
                 ' Everything after the first space of the timestamp is kept as the time part and
                 ' compared with ToLongTimeString(). For a 19-character timestamp whose first space
                 ' is at 9, Right takes the last 10 characters, such as "3:04:05 PM".
@@ -224,7 +224,7 @@ Err3:
                 ' The match is to the second, so an entry fires only on a tick that falls within
                 ' its stored second. Ticks come every 700 ms, so two can fall within one second;
                 ' the later one has left the sub above, as that second is already handled.
-                If CurrTime.ToString() = tstmpext.ToString() Then
+                If CurrTime = tstmpext Then
 
                     Dim NowDay As String = DateAndTime.Now.DayOfWeek.ToString()
                     '=============================================================================================OOO
@@ -244,7 +244,7 @@ Err3:
                     ' indxofy is the last character of the mode (DWYpart) in listitem; for a weekly
                     ' entry it moves on to the "y" that ends the stored weekday.
                     Dim indxofy As Integer = tstmpvkcut + 1 + ylcut
-                    If DWYpart = "Call Phone Weekly".ToString() Then indxofy = InStr(indxofy + 2, listitem, "y")
+                    If DWYpart = "Call Phone Weekly" Then indxofy = InStr(indxofy + 2, listitem, "y")
                     ' trimmd is the text after indxofy and its space.
                     ' Ending 7 characters before its last space leaves out a suffix like
                     ' " Voice A12": a space, the five-letter kind, a space, the letter and index.
@@ -266,25 +266,25 @@ Err3:
                     ' The character before the index is the list letter from SetButton_Click: "A"
                     ' for cntcListBox, "B" for cntctnmbrListBox.
                     Dim abcab As String = Microsoft.VisualBasic.Left(abc, 1)
-                    If abcab = "A".ToString() Then
+                    If abcab = "A" Then
                         cntcListBox.SelectedIndex = indextoa
                         Me.UsrBox.Text = cntcListBox.SelectedItem.ToString
                     End If
                     cntctnmbrListBox.SelectedIndex = indextoa
-                    If abcab = "B".ToString() Then
+                    If abcab = "B" Then
                         cntctnmbrListBox.SelectedIndex = indextoa
                         Me.UsrBox.Text = cntctnmbrListBox.SelectedItem.ToString
                     End If
 
-                    If abcab = "A".ToString() Then
+                    If abcab = "A" Then
                         Dim gtalist As String = CStr(cntcListBox.Items.Item(indextoa))
-                        Me.CntctTextbox.Text = gtalist.ToString
+                        Me.CntctTextbox.Text = gtalist
                         UsrBox.Text = gtalist        'update Usr box to dispay contact name
                     End If
 
-                    If abcab = "B".ToString() Then
+                    If abcab = "B" Then
                         Dim gtblist As String = CStr(cntctnmbrListBox.Items.Item(indextoa))
-                        Me.CntctTextbox.Text = gtblist.ToString
+                        Me.CntctTextbox.Text = gtblist
                         UsrBox.Text = gtblist        'update Usr box to dispay contact name
                     End If
 
@@ -308,16 +308,16 @@ Err3:
                     weakleeTextBox.Text = ""
 
 
-                    daynowtextBox.Text = NowDay.ToString
-                    dtTimeTextBox.Text = xt.ToString()
-                    DyOfweekTextBox.Text = DWYpart.ToString()
+                    daynowtextBox.Text = NowDay
+                    dtTimeTextBox.Text = xt
+                    DyOfweekTextBox.Text = DWYpart
                     sowndtypeTextBox.Text = getlastly2T
                     msgTextBox.Text = trimmd4
 
-                    Dim cntiin As Integer = InStr(35, listitem, "y".ToString(), CompareMethod.Binary)
+                    Dim cntiin As Integer = InStr(35, listitem, "y", CompareMethod.Binary)
                     Dim dydtcntnt As String = Microsoft.VisualBasic.Right(listitem, Microsoft.VisualBasic.Len(listitem) - cntiin)
                     dydtcntnt = Microsoft.VisualBasic.Trim(dydtcntnt)
-                    Dim lowendin As Integer = InStr(dydtcntnt, "y".ToString(), CompareMethod.Binary)
+                    Dim lowendin As Integer = InStr(dydtcntnt, "y", CompareMethod.Binary)
                     ' Weekday names all end in "y", so cutting at the first "y" left after
                     ' trimming keeps the stored day for matching against NowDay, e.g. 7 characters
                     ' for "Tuesday".
@@ -325,19 +325,19 @@ Err3:
                     weakleeTextBox.Text = weekdycntnt
                     ' xt holds the full current date and time, so a one-time entry must match its
                     ' stored date as well as its second.
-                    If Me.DyOfweekTextBox.Text.ToString() = "Call One Time Only".ToString() And xt.ToString() = tstmpvk.ToString() Then
+                    If Me.DyOfweekTextBox.Text = "Call One Time Only" And xt = tstmpvk Then
                         Me.CaulButton.PerformClick()
                         Dim Skipafter3 As Boolean = False
-                        If listitem.ToString().Contains("Media").ToString() Then Skipafter3 = True
+                        If listitem.ToString().Contains("Media") Then Skipafter3 = True
                         If Skipafter3 = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
                         callfone()
                     End If
                     '---------------------------------------------------------------------------
-                    If Me.DyOfweekTextBox.Text.ToString() = "Call Phone Weekly".ToString() And CurrTime.ToString = tstmpext.ToString And weekdycntnt.ToString = NowDay.ToString Then
+                    If Me.DyOfweekTextBox.Text = "Call Phone Weekly" And CurrTime = tstmpext And weekdycntnt = NowDay Then
 
                         Me.CaulButton.PerformClick()
                         Dim Skipafter4 As Boolean = False
-                        If listitem.ToString().Contains("Media").ToString() Then Skipafter4 = True
+                        If listitem.ToString().Contains("Media") Then Skipafter4 = True
                         If Skipafter4 = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
                         callfone()
                         ' Each recurring branch leaves the sub once a call is started, so later
@@ -347,9 +347,9 @@ Err3:
                     End If
                     '---------------------------------------------------------------------------
                     '=============================================================================================OOO
-                    If Me.DyOfweekTextBox.Text.ToString() = "Call Phone Daily".ToString() And CurrTime.ToString = tstmpext.ToString Then
+                    If Me.DyOfweekTextBox.Text = "Call Phone Daily" And CurrTime = tstmpext Then
                         Dim Skipafter1 As Boolean = False
-                        If listitem.ToString().Contains("Media").ToString() Then Skipafter1 = True
+                        If listitem.ToString().Contains("Media") Then Skipafter1 = True
                         If Skipafter1 = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
                         Me.CaulButton.PerformClick()
                         callfone()
@@ -357,10 +357,10 @@ Err3:
                     End If
 
                     '===================================================================================================
-                    If Me.DyOfweekTextBox.Text = "Monday-Friday" And MYCLCT.Contains(NowDay.ToString()) And CurrTime.ToString = tstmpext.ToString() Then
+                    If Me.DyOfweekTextBox.Text = "Monday-Friday" And MYCLCT.Contains(NowDay) And CurrTime = tstmpext Then
                         Dim Skipafter5 As Boolean = False
 
-                        If listitem.ToString().Contains("Media").ToString() Then Skipafter5 = True
+                        If listitem.ToString().Contains("Media") Then Skipafter5 = True
                         If Skipafter5 = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
                         Me.CaulButton.PerformClick()
 
@@ -370,21 +370,21 @@ Err3:
 
                     End If
                     '===================================================================================================
-                    If Me.DyOfweekTextBox.Text = "Monday-Saturday" And MYCLCT2.Contains(NowDay.ToString()) And CurrTime.ToString = tstmpext.ToString() Then
+                    If Me.DyOfweekTextBox.Text = "Monday-Saturday" And MYCLCT2.Contains(NowDay) And CurrTime = tstmpext Then
 
                         Me.CaulButton.PerformClick()
                         Dim Skipafter6 As Boolean = False
-                        If listitem.ToString().Contains("Media").ToString() Then Skipafter6 = True
+                        If listitem.ToString().Contains("Media") Then Skipafter6 = True
                         If Skipafter6 = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
                         callfone()
                         Exit Sub
                     End If
                     '==================================================================================================
-                    If Me.DyOfweekTextBox.Text = "Saturday-Sunday" And MYCLCT3.Contains(NowDay.ToString()) And CurrTime.ToString = tstmpext.ToString() Then
+                    If Me.DyOfweekTextBox.Text = "Saturday-Sunday" And MYCLCT3.Contains(NowDay) And CurrTime = tstmpext Then
 
                         Me.CaulButton.PerformClick()
                         Dim Skipafter7 As Boolean = False
-                        If listitem.ToString().Contains("Media").ToString() Then Skipafter7 = True
+                        If listitem.ToString().Contains("Media") Then Skipafter7 = True
                         If Skipafter7 = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
                         callfone()
                         Exit Sub
@@ -400,8 +400,8 @@ Err3:
     ''' (and recrdedCheckBox cleared), a Media entry's file into fleTextBox.
     ''' </summary>
     Public Sub callfone()
-        If sowndtypeTextBox.Text = "Media".ToString() Then fleTextBox.Text = msgTextBox.Text
-        If sowndtypeTextBox.Text = "Voice".ToString() Then
+        If sowndtypeTextBox.Text = "Media" Then fleTextBox.Text = msgTextBox.Text
+        If sowndtypeTextBox.Text = "Voice" Then
             voicebox.Text = msgTextBox.Text
             Me.recrdedCheckBox.CheckState = CheckState.Unchecked
         End If
@@ -434,10 +434,10 @@ Err3:
         If Me.lodeTimer.Enabled = True Then Exit Sub
         Dim txtvalue As String = OvrtxtTime.Text
         Dim timevlue As Integer = CInt(txtvalue)
-        If Me.OvrtxtTime.Text = "60".ToString() Then
+        If Me.OvrtxtTime.Text = "60" Then
             Me.ovrlimitTimer.Stop()
             Me.ovrlimitTimer.Enabled = False
-            Me.OvrtxtTime.Text = "0".ToString()
+            Me.OvrtxtTime.Text = "0"
             Me.CanButton.PerformClick()
             Me.sttusTimer.Enabled = False
             Me.sttusTimer.Stop()
@@ -451,7 +451,7 @@ Err3:
         Dim ProcsArr As Process() = Process.GetProcesses
         For Each ProcessFromArr As Process In ProcsArr
             ' Only the first process named "Skype" is killed.
-            If ProcessFromArr.ProcessName.ToString() = "Skype".ToString() Then
+            If ProcessFromArr.ProcessName = "Skype" Then
                 ProcessFromArr.Kill()
                 Exit Sub
             End If
@@ -477,7 +477,7 @@ Err3:
 
     Private Sub crrentdayTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles crrentdayTimer.Tick
         Dim ttle As String = DateAndTime.Now.DayOfWeek.ToString()
-        Me.daynowtextBox.Text = ttle.ToString()
+        Me.daynowtextBox.Text = ttle
     End Sub
 
     Private Sub ovrlimitTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ovrlimitTimer.Tick

@@ -9,8 +9,8 @@ Public Class msgForm
         Dim proc As Process
         processgroup = Process.GetProcesses()
         For Each proc In processgroup
-            Select Case proc.ProcessName.ToString
-                Case "Skype".ToString
+            Select Case proc.ProcessName
+                Case "Skype"
                     proc.Kill()
                     Exit Sub
             End Select
