@@ -232,13 +232,12 @@ Err3:
                     Dim Getlth As Integer = lgth - tstmpvkcut
                     ' Skips the "M" and the space after it, leaving text that starts with the
                     ' reminder mode.
-                    Dim GetLEn As String = Microsoft.VisualBasic.Right(listitem, Getlth - 1)
+                    Dim FromMode As String = Microsoft.VisualBasic.Right(listitem, Getlth - 1)
                     ' Every mode name ends in "y". Starting at 10 steps past the "y" in "Monday"
                     ' and "Saturday", so DWYpart is the whole mode name, e.g. 13 characters for
                     ' "Monday-Friday".
-                    Dim ylcut As Integer = InStr(10, GetLEn, "y")      'Locate cut index for first y in tstmp
-                    Dim ylcut2 As Integer = Len(GetLEn)
-                    Dim DWYpart As String = Microsoft.VisualBasic.Left(GetLEn, ylcut)
+                    Dim ylcut As Integer = InStr(10, FromMode, "y")      'Locate cut index for first y in tstmp
+                    Dim DWYpart As String = Microsoft.VisualBasic.Left(FromMode, ylcut)
                     'Get save dateTime 2nd y marker
 
                     ' indxofy is the last character of the mode (DWYpart) in listitem; for a weekly
@@ -251,39 +250,39 @@ Err3:
                     Dim gtmsg2 As Integer = lgth - indxofy - 1
                     Dim trimmd As String = Microsoft.VisualBasic.Right(listitem, gtmsg2)
                     Dim trimmd3ln As Integer = InStrRev(trimmd, " ") - 7
-                    Dim trimmd4 As String = Microsoft.VisualBasic.Left(trimmd, trimmd3ln)
+                    Dim MsgText As String = Microsoft.VisualBasic.Left(trimmd, trimmd3ln)
 
                     ' The index is all that follows the list letter after the last space.
-                    Dim NO As String = Microsoft.VisualBasic.Mid(listitem, InStrRev(listitem, " ") + 2)
-                    Dim getlstly As String = Microsoft.VisualBasic.Right(listitem, 7 + Len(NO))
+                    Dim IndexText As String = Microsoft.VisualBasic.Mid(listitem, InStrRev(listitem, " ") + 2)
+                    Dim KindSuffix As String = Microsoft.VisualBasic.Right(listitem, 7 + Len(IndexText))
                     ' The 5 characters before a suffix like " A3" are the kind, "Voice" or
                     ' "Media".
-                    Dim getlastly2T As String = Microsoft.VisualBasic.Left(getlstly, 5)
+                    Dim SoundKind As String = Microsoft.VisualBasic.Left(KindSuffix, 5)
 
-                    Dim indextoa As Integer = CInt(NO)
+                    Dim ContactIndex As Integer = CInt(IndexText)
                     'update listbox to view what user logged as contact name matching user instrution
-                    Dim abc As String = Microsoft.VisualBasic.Right(listitem, 1 + Len(NO))
+                    Dim LetterIndex As String = Microsoft.VisualBasic.Right(listitem, 1 + Len(IndexText))
                     ' The character before the index is the list letter from SetButton_Click: "A"
                     ' for cntcListBox, "B" for cntctnmbrListBox.
-                    Dim abcab As String = Microsoft.VisualBasic.Left(abc, 1)
-                    If abcab = "A" Then
-                        cntcListBox.SelectedIndex = indextoa
+                    Dim ListLetter As String = Microsoft.VisualBasic.Left(LetterIndex, 1)
+                    If ListLetter = "A" Then
+                        cntcListBox.SelectedIndex = ContactIndex
                         Me.UsrBox.Text = cntcListBox.SelectedItem.ToString
                     End If
-                    cntctnmbrListBox.SelectedIndex = indextoa
-                    If abcab = "B" Then
-                        cntctnmbrListBox.SelectedIndex = indextoa
+                    cntctnmbrListBox.SelectedIndex = ContactIndex
+                    If ListLetter = "B" Then
+                        cntctnmbrListBox.SelectedIndex = ContactIndex
                         Me.UsrBox.Text = cntctnmbrListBox.SelectedItem.ToString
                     End If
 
-                    If abcab = "A" Then
-                        Dim gtalist As String = CStr(cntcListBox.Items.Item(indextoa))
+                    If ListLetter = "A" Then
+                        Dim gtalist As String = CStr(cntcListBox.Items.Item(ContactIndex))
                         Me.CntctTextbox.Text = gtalist
                         UsrBox.Text = gtalist        'update Usr box to dispay contact name
                     End If
 
-                    If abcab = "B" Then
-                        Dim gtblist As String = CStr(cntctnmbrListBox.Items.Item(indextoa))
+                    If ListLetter = "B" Then
+                        Dim gtblist As String = CStr(cntctnmbrListBox.Items.Item(ContactIndex))
                         Me.CntctTextbox.Text = gtblist
                         UsrBox.Text = gtblist        'update Usr box to dispay contact name
                     End If
@@ -311,8 +310,8 @@ Err3:
                     daynowtextBox.Text = NowDay
                     dtTimeTextBox.Text = xt
                     DyOfweekTextBox.Text = DWYpart
-                    sowndtypeTextBox.Text = getlastly2T
-                    msgTextBox.Text = trimmd4
+                    sowndtypeTextBox.Text = SoundKind
+                    msgTextBox.Text = MsgText
 
                     Dim cntiin As Integer = InStr(35, listitem, "y", CompareMethod.Binary)
                     Dim dydtcntnt As String = Microsoft.VisualBasic.Right(listitem, Microsoft.VisualBasic.Len(listitem) - cntiin)
@@ -327,18 +326,18 @@ Err3:
                     ' stored date as well as its second.
                     If Me.DyOfweekTextBox.Text = "Call One Time Only" And xt = tstmpvk Then
                         Me.CaulButton.PerformClick()
-                        Dim Skipafter3 As Boolean = False
-                        If listitem.ToString().Contains("Media") Then Skipafter3 = True
-                        If Skipafter3 = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
+                        Dim IsMedia As Boolean = False
+                        If listitem.ToString().Contains("Media") Then IsMedia = True
+                        If IsMedia = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
                         callfone()
                     End If
                     '---------------------------------------------------------------------------
                     If Me.DyOfweekTextBox.Text = "Call Phone Weekly" And CurrTime = tstmpext And weekdycntnt = NowDay Then
 
                         Me.CaulButton.PerformClick()
-                        Dim Skipafter4 As Boolean = False
-                        If listitem.ToString().Contains("Media") Then Skipafter4 = True
-                        If Skipafter4 = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
+                        Dim IsMedia As Boolean = False
+                        If listitem.ToString().Contains("Media") Then IsMedia = True
+                        If IsMedia = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
                         callfone()
                         ' Each recurring branch leaves the sub once a call is started, so later
                         ' entries due in the same second are not reached this tick. The one-time
@@ -348,9 +347,9 @@ Err3:
                     '---------------------------------------------------------------------------
                     '=============================================================================================OOO
                     If Me.DyOfweekTextBox.Text = "Call Phone Daily" And CurrTime = tstmpext Then
-                        Dim Skipafter1 As Boolean = False
-                        If listitem.ToString().Contains("Media") Then Skipafter1 = True
-                        If Skipafter1 = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
+                        Dim IsMedia As Boolean = False
+                        If listitem.ToString().Contains("Media") Then IsMedia = True
+                        If IsMedia = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
                         Me.CaulButton.PerformClick()
                         callfone()
                         Exit Sub
@@ -358,10 +357,10 @@ Err3:
 
                     '===================================================================================================
                     If Me.DyOfweekTextBox.Text = "Monday-Friday" And MYCLCT.Contains(NowDay) And CurrTime = tstmpext Then
-                        Dim Skipafter5 As Boolean = False
+                        Dim IsMedia As Boolean = False
 
-                        If listitem.ToString().Contains("Media") Then Skipafter5 = True
-                        If Skipafter5 = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
+                        If listitem.ToString().Contains("Media") Then IsMedia = True
+                        If IsMedia = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
                         Me.CaulButton.PerformClick()
 
                         callfone()
@@ -373,9 +372,9 @@ Err3:
                     If Me.DyOfweekTextBox.Text = "Monday-Saturday" And MYCLCT2.Contains(NowDay) And CurrTime = tstmpext Then
 
                         Me.CaulButton.PerformClick()
-                        Dim Skipafter6 As Boolean = False
-                        If listitem.ToString().Contains("Media") Then Skipafter6 = True
-                        If Skipafter6 = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
+                        Dim IsMedia As Boolean = False
+                        If listitem.ToString().Contains("Media") Then IsMedia = True
+                        If IsMedia = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
                         callfone()
                         Exit Sub
                     End If
@@ -383,9 +382,9 @@ Err3:
                     If Me.DyOfweekTextBox.Text = "Saturday-Sunday" And MYCLCT3.Contains(NowDay) And CurrTime = tstmpext Then
 
                         Me.CaulButton.PerformClick()
-                        Dim Skipafter7 As Boolean = False
-                        If listitem.ToString().Contains("Media") Then Skipafter7 = True
-                        If Skipafter7 = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
+                        Dim IsMedia As Boolean = False
+                        If listitem.ToString().Contains("Media") Then IsMedia = True
+                        If IsMedia = True Then Me.recrdedCheckBox.CheckState = CheckState.Checked
                         callfone()
                         Exit Sub
                     End If
