@@ -52,7 +52,6 @@ Partial Public Class Form2
     End Sub
 
     Public Sub chkonlinestatus()
-        Dim i As Integer = 0
 
     End Sub
 
@@ -422,14 +421,7 @@ CancelPress:
     ''' </summary>
     Private Sub sttusTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sttusTimer.Tick
 
-        Dim A As Integer = 0
-        Dim AA As String
-        AA = StatxtTime.Text
-        A = CInt(AA)
-        Dim B As Integer
-
-        B = A + 1
-        StatxtTime.Text = (B)
+        StatxtTime.Text = CStr(CInt(StatxtTime.Text) + 1)
 
     End Sub
 

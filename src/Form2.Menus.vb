@@ -123,8 +123,6 @@ Partial Public Class Form2
 
 
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim hostname As String = Dns.GetHostName()
-
         Dim ipAddress As String = GetIPAddress.ToString
         usrIPaddrssBox.Text = ipAddress
 
@@ -139,7 +137,6 @@ Partial Public Class Form2
         Dim VoiceList As ReadOnlyCollection(Of InstalledVoice) = p_objSynth.GetInstalledVoices(CultureInfo.CurrentCulture)
         Dim voice As VoiceInfo = Nothing
         Dim installed_voice As InstalledVoice
-        Dim cls_index As Integer = 0
         For Each installed_voice In VoiceList
             voice = installed_voice.VoiceInfo
             Me.VoisisComboBox.Items.Add(voice.Name.ToString)
@@ -233,15 +230,10 @@ exit1:
 
         Else
             Dim ccr As StreamReader = New StreamReader("C:\Program Files\Skype Call Reminder\Contact Calls.txt")
-            Dim myscheduledcalls As Integer
-
-            myscheduledcalls = 0
-
             ' Every line, blank ones included, becomes one list entry in file order.
             Do Until ccr.EndOfStream
                 mydate = ccr.ReadLine()
                 msgsListBox.Items.Add(mydate)
-                myscheduledcalls = myscheduledcalls + 1
             Loop
             ccr.Close()
         End If
@@ -254,7 +246,6 @@ exit1:
     ''' </summary>
     Public Sub lodecontacts()
 
-        Dim mycontacts As Integer
         Dim mycontact1 As String
         Dim mycontact2 As String
 
@@ -267,11 +258,9 @@ exit1:
 
             Dim mc1 As StreamReader = New StreamReader("C:\Program Files\Skype Call Reminder\List1.txt")
 
-            mycontacts = 0
             Do Until mc1.EndOfStream
                 mycontact1 = mc1.ReadLine()
                 cntctnmbrListBox.Items.Add(mycontact1)
-                mycontacts = mycontacts + 1
 
             Loop
             mc1.Close()

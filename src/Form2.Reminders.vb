@@ -30,10 +30,8 @@ Err2:
             cntcListBox.Items.RemoveAt(Slctindx)
 
             Dim msgbxmsg As String = "Delete this contact from file?" & vbCr & "This won't affect your online Skype list" & vbCr & "and will only change the contact lists" & vbCr & "shown when the program first starts."
-            Dim button As MsgBoxStyle
-            button = MsgBoxStyle.YesNo
             Dim response As MsgBoxResult
-            response = MsgBox(msgbxmsg, button, "Delete contact? " & cntctName)
+            response = MsgBox(msgbxmsg, MsgBoxStyle.YesNo, "Delete contact? " & cntctName)
 
             If response = MsgBoxResult.No Then Exit Sub
             If response = MsgBoxResult.Yes Then
@@ -146,8 +144,7 @@ lbl:    Dim dyOfwk As String = DateTimePicker1.Value.DayOfWeek.ToString()
         Dim iopndialog As New OpenFileDialog
         iopndialog.Title = "Sound File for playback"
         If iopndialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Dim strfilname As String = iopndialog.FileName
-            Me.fleTextBox.Text = strfilname
+            Me.fleTextBox.Text = iopndialog.FileName
             Me.recrdedCheckBox.CheckState = CheckState.Checked
         End If
     End Sub
@@ -155,12 +152,11 @@ lbl:    Dim dyOfwk As String = DateTimePicker1.Value.DayOfWeek.ToString()
     Private Sub PlyfileButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlyfileButton.Click
         On Error GoTo Err3
         If File.Exists(fleTextBox.Text) Then
-            Dim list As String = "C:\Program Files\Windows Media Player\wmplayer.exe"
+            Dim player As String = "C:\Program Files\Windows Media Player\wmplayer.exe"
             ' Quotes keep a path with spaces as one argument. Errors from starting the player are
             ' cleared silently.
             Dim text As String = """" & fleTextBox.Text & """"
-            Dim args As String = text
-            System.Diagnostics.Process.Start(list, args & " /normal")
+            System.Diagnostics.Process.Start(player, text & " /normal")
         End If
         Exit Sub
 Err3:
@@ -173,16 +169,12 @@ Err3:
     End Sub
 
     Private Sub lodeTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lodeTimer.Tick
-        Dim txtvlue As String = txtLode.Text
-        Dim tmvlue As Integer = CInt(txtvlue)
-        Dim addvlu As Integer = tmvlue + 1
-        txtLode.Text = CStr(addvlu)
+        txtLode.Text = CStr(CInt(txtLode.Text) + 1)
     End Sub
 
     Private Sub txtLode_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLode.TextChanged
-        Dim txtvalue As String = txtLode.Text
         ' CInt throws if the text is not a whole number, so txtLode must always hold one.
-        Dim timevlue As Integer = CInt(txtvalue)
+        Dim timevlue As Integer = CInt(txtLode.Text)
         ' txtLode counts lodeTimer ticks. At 6 the Skype client is started if it is not running;
         ' at 7 the timer stops and the count returns to "0", which re-enters this handler and does
         ' nothing.
@@ -431,8 +423,7 @@ Err3:
         ' Ignored while lodeTimer is counting. At 60 ovrlimitTimer ticks the call is cancelled,
         ' sttusTimer stopped and msgForm shown; resetting to "0" re-enters here without effect.
         If Me.lodeTimer.Enabled = True Then Exit Sub
-        Dim txtvalue As String = OvrtxtTime.Text
-        Dim timevlue As Integer = CInt(txtvalue)
+        Dim timevlue As Integer = CInt(OvrtxtTime.Text)
         If Me.OvrtxtTime.Text = "60" Then
             Me.ovrlimitTimer.Stop()
             Me.ovrlimitTimer.Enabled = False
@@ -475,15 +466,11 @@ Err3:
     End Sub
 
     Private Sub crrentdayTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles crrentdayTimer.Tick
-        Dim ttle As String = DateAndTime.Now.DayOfWeek.ToString()
-        Me.daynowtextBox.Text = ttle
+        Me.daynowtextBox.Text = DateAndTime.Now.DayOfWeek.ToString()
     End Sub
 
     Private Sub ovrlimitTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ovrlimitTimer.Tick
-        Dim txtvalue As String = Me.OvrtxtTime.Text
-        Dim timevlue As Integer = CInt(txtvalue)
-        Dim cntAction As Integer = timevlue + 1
-        Me.OvrtxtTime.Text = CStr(cntAction)
+        Me.OvrtxtTime.Text = CStr(CInt(Me.OvrtxtTime.Text) + 1)
     End Sub
 
     Private Sub autostrtComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles autostrtComboBox.SelectedIndexChanged

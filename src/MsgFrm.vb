@@ -48,7 +48,7 @@ err:
     Private Sub MsgFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim voices = p_objSynth.GetInstalledVoices(CultureInfo.CurrentCulture)
         ' With no installed voice for the current culture the list stays empty.
-        Dim vi As VoiceInfo = Nothing : Dim i As Integer = 0
+        Dim vi As VoiceInfo = Nothing
         ' List all the voices:
         For Each v In voices
             vi = v.VoiceInfo
