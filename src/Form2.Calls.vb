@@ -221,7 +221,7 @@ NextCheck:
             ' already hold the number.
             If Microsoft.VisualBasic.Left(selectedHandle, 1) <> "+" Then
                 UsrBox.Text = cntcListBox.SelectedItem.ToString
-                GoTo NextCheck
+                GoTo PlaceByName
             Else
 
             End If
@@ -337,7 +337,7 @@ NextCheck:
             CaulButton.Enabled = True
             Exit Sub
 
-NextCheck:
+PlaceByName:
 
             Skype.Client.OpenContactsTab()
 

@@ -118,8 +118,8 @@ Err2:
         If Me.abBox.Text = "B" Then
             cntcindx = "B" & Me.cntctnmbrListBox.SelectedIndex
         End If
-        ' Weekly entries take an extra day-of-week field, so they are built at lbl.
-        If Me.RmdrTypComboBox.Text = "Call Phone Weekly" Then GoTo lbl
+        ' Weekly entries take an extra day-of-week field, so they are built at weekly.
+        If Me.RmdrTypComboBox.Text = "Call Phone Weekly" Then GoTo weekly
         If Me.recrdedCheckBox.CheckState = CheckState.Unchecked Then
             ' Entry layout is timestamp, mode, message or file path, then " Voice " or " Media "
             ' and the list letter with index. sndTimer_Tick cuts fields by these positions, so any
@@ -131,7 +131,7 @@ Err2:
         End If
         Exit Sub
 ' The weekday of the picked date, as DateTimePicker1_ValueChanged shows it in DyOfweekTextBox.
-lbl:    Dim dyOfwk As String = DateTimePicker1.Value.DayOfWeek.ToString()
+weekly:    Dim dyOfwk As String = DateTimePicker1.Value.DayOfWeek.ToString()
         If Me.recrdedCheckBox.CheckState = CheckState.Unchecked Then
             Me.msgsListBox.Items.Add(Me.DateTimePicker1.Value.ToString() & " " & Me.RmdrTypComboBox.Text & " " & dyOfwk & " " & voicebox.Text & " Voice " & cntcindx.ToString)
         End If
